@@ -1,0 +1,329 @@
+Imports System.Data.OleDb
+Imports System.Collections.Generic
+
+Partial Public Class FrmDataLPQ
+    Inherits System.Windows.Forms.Form
+
+    Public Sub SimpanDetail()
+        Try
+            Dim sSQL As String
+            Dim ssnoagenda As String
+            Dim ssnipkepsek As String
+            Dim MyKuncigembok As String
+            Dim MyKuncigembokMath As String
+            Dim MyTeks As String
+            Dim myTeksEnkrip As String
+            Dim myKunciRandom1 As String
+            Dim myKunciRandom2 As String
+
+            Dim DbCmd As OleDbCommand
+            Dim DbConn As OleDbConnection
+
+            sSQL = ""
+            ssnipkepsek = ""
+            ssnoagenda = ""
+            myKunciRandom1 = ""
+            myKunciRandom2 = ""
+            myTeksEnkrip = ""
+            Dim Rand As New Random
+
+            DbConn = New OleDbConnection(MyconnStr)
+            DbCmd = New OleDbCommand
+            'detil -----------------
+
+            For df As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' This column list is shared by the executed insert and by the text that gets
+                ' encrypted. After nomorrecord, its order must match the grid columns one for one
+                ' (48 of them). Then come the seven stamp columns.
+                MySQL = " insert into lpq_detail " & _
+              "(nomorrecord, " & _
+                    "    lpq_ns, lpq_jenis, lpq_nama, lpq_alamat, lpq_telp,   lpq_provinsi, lpq_kabupaten, lpq_kecamatan,   kepala_nama, kepala_jenis_kelamin, kepala_pendidikan, kepala_pengalaman,   kat_wilayah, tahun_berdiri, bagunan_status, kat_ruang,   pembina, metode, belajar_ibadah, belajar_qiroraat, belajar_seni, belajar_lain,   ust_tidak_lk, ust_tidak_pr, ust_ks1_lk, ust_ks1_pr,   ust_s1_lk, ust_s1_pr, ust_bs1_lk, ust_bs1_pr, ust_pondok_lk, ust_pondok_pr,   jumlah_rombel, santri_tidak_lk, santri_tidak_pr, santri_ra_lk, santri_ra_pr,  santri_mi_lk, santri_mi_pr, santri_mts_lk, santri_mts_pr,   santri_miskin_lk, santri_miskin_pr, lulusan, sumber_dana, operasional, uiran, gaji,  create_date, create_by, cprov, cdist, tahun, semester, thekey   ) values "
+
+                ' sSQL is only built as literal text so it can be encrypted into thekey. The row
+                ' is actually written through the parameterised sInsert below.
+                sSQL = "('niprandom' "
+                Dim nilaiKolom As New List(Of String)
+                Dim sParam As String = "(?"
+
+                For xy As Integer = 0 To (DataGridView1.ColumnCount - 1)
+
+                    ' Column 0 starts the record number from the current time with "/", ":" and
+                    ' spaces removed. The result follows the culture's date format.
+                    If xy = "0" Then
+                        ssnoagenda = Now.ToString().Replace("/", "")
+                        ssnoagenda = ssnoagenda.ToString().Replace(":", "")
+                        ssnoagenda = ssnoagenda.ToString().Replace(" ", "")
+                    End If
+                    ' Column 1's value is appended with "/" removed. This makes records created in
+                    ' the same second differ by type.
+                    If xy = "1" Then
+                        ssnoagenda = ssnoagenda & DataGridView1.Item(xy, df).Value.ToString().Replace("/", "")
+                    End If
+
+                    ' An empty cell is stored as an empty string, so every column still gets a
+                    ' value.
+                    If DataGridView1.Item(xy, df).Value Is Nothing Then
+                        ssnipkepsek = ""
+                    Else
+                        ssnipkepsek = DataGridView1.Item(xy, df).Value
+
+                    End If
+                    nilaiKolom.Add(ssnipkepsek.ToString())
+                    ' One "?" per grid column, after the leading "?" for nomorrecord. Placeholders
+                    ' therefore total ColumnCount + 1.
+                    sParam = sParam & ", ?"
+                    ' Doubling quotes only affects the literal text. The parameter value was
+                    ' already added unescaped.
+                    ssnipkepsek = ssnipkepsek.ToString().Replace("'", "''")
+
+                    sSQL = sSQL & ", '" & ssnipkepsek & "' "
+
+                Next
+
+                'key pertama
+                MyKuncigembok = hashClass.GetMd5Hash(Now)
+                'key kedua
+
+                MyKuncigembokMath = hashClass.GetMd5Hash(Now & Now)
+
+
+                Dim myTanggal As Date = DateTime.Now
+                ' Random 7-digit suffix, 1000000 to 9999998, appended to the record number.
+                Dim myRandom As Integer = Rand.Next(1000000, 9999999)
+                sSQL = sSQL & ",  date(), '" & myRealname & "', '" & myCprov & "', '" & myCdist & "', '" & myPendataanTahun & "', '" & myPendataanSemester & "', 'kuncigembok' ); "
+                sSQL = MySQL & sSQL
+
+
+                ' Must produce the same value as @nomorrecord. Otherwise the encrypted text would
+                ' not describe the stored row.
+                sSQL = sSQL.Replace("niprandom", ssnoagenda & myRandom)
+
+                Dim nMTickMiliS As Long = myTanggal.Ticks
+                Dim sMTickMiliS As String = nMTickMiliS.ToString()
+                ' The first five digits of the 18-digit tick count.
+                myKunciRandom1 = sMTickMiliS.Substring(0, 5)
+
+                Dim nMilis As Integer = myTanggal.Millisecond
+                Dim sMilis As String = nMilis.ToString()
+                ' The first digit of the millisecond, so 7 and 742 both give "7".
+                myKunciRandom2 = sMilis.Substring(0, 1)
+
+
+                MyTeks = sSQL
+                ' Encrypted while the text still holds the 'kuncigembok' placeholder, before the
+                ' key is substituted.
+                myTeksEnkrip = EncryptRJ256(MyKuncigembok, MyKuncigembokMath, MyTeks)
+
+                ' Layout: r2 (1 char) + r1 (5 chars) + key1 + ciphertext + key2 + r1 + r2. Both
+                ' ends mirror each other, so six characters can be stripped from each side.
+                ssnipkepsek = myKunciRandom2 & myKunciRandom1 & MyKuncigembok & myTeksEnkrip & MyKuncigembokMath & myKunciRandom1 & myKunciRandom2  'cukup tukar posisi
+
+                sSQL = sSQL.Replace("kuncigembok", ssnipkepsek)
+
+
+                ' date() is evaluated by the database for create_date and takes no parameter. The
+                ' six "?" are create_by through thekey.
+                Dim sInsert As String = MySQL & sParam & ",  date(), ?, ?, ?, ?, ?, ? ); "
+
+                DbConn = New OleDbConnection(MyconnStr)
+                DbConn.Open()
+                ' OleDb binds parameters by position and ignores their names. The AddWithValue
+                ' order must match the "?" order exactly.
+                Cmd = New OleDbCommand(sInsert, DbConn)
+                Cmd.Parameters.AddWithValue("@nomorrecord", ssnoagenda & myRandom)
+                For ip As Integer = 0 To nilaiKolom.Count - 1
+                    Cmd.Parameters.AddWithValue("@p" & ip, nilaiKolom(ip))
+                Next
+                ' Concatenating with "" turns Nothing into an empty string.
+                Cmd.Parameters.AddWithValue("@create_by", "" & myRealname)
+                Cmd.Parameters.AddWithValue("@cprov", If(myCprov, ""))
+                Cmd.Parameters.AddWithValue("@cdist", If(myCdist, ""))
+                Cmd.Parameters.AddWithValue("@tahun", If(myPendataanTahun, ""))
+                Cmd.Parameters.AddWithValue("@semester", If(myPendataanSemester, ""))
+                Cmd.Parameters.AddWithValue("@thekey", ssnipkepsek)
+                ' Each row commits on its own. If a row fails, earlier rows stay saved, and the
+                ' Catch skips all later rows.
+                Cmd.ExecuteNonQuery()
+                DbConn.Close()
+
+            Next
+
+            ' Also shown when the grid had no rows and nothing was written.
+            MessageBox.Show("Hasil Eksport berhasil disimpan.", "Informasi menyimpan database LPQ", MessageBoxButtons.OK, _
+                           MessageBoxIcon.Information)
+
+        Catch ex As Exception
+            MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan menyimpan database LPQ", MessageBoxButtons.OK, _
+                           MessageBoxIcon.Error)
+
+        Finally
+        End Try
+
+    End Sub
+    Public Sub PersonelLoad()
+
+        Try
+
+            Dim DbConn As OleDbConnection
+            Dim TipeSimpan As String
+            DbConn = New OleDbConnection(MyconnStr)
+            TipeSimpan = "0"
+
+            ' Uses the same four values that SimpanDetail stamps, so only the current province,
+            ' district, year and semester are loaded.
+            MySQL = "select * from lpq_detail " _
+                           & "where cprov=? and  cdist=? and  tahun=? and   semester=?"
+
+            Cmd = New OleDbCommand(MySQL, DbConn)
+            Cmd.Parameters.AddWithValue("@cprov", If(myCprov, ""))
+            Cmd.Parameters.AddWithValue("@cdist", If(myCdist, ""))
+            Cmd.Parameters.AddWithValue("@tahun", If(myPendataanTahun, ""))
+            Cmd.Parameters.AddWithValue("@semester", If(myPendataanSemester, ""))
+            DbConn.Open()
+            Dr = Cmd.ExecuteReader
+            While Dr.Read
+                ' 48 elements, indices 0 to 47. Their order must match the grid columns and the
+                ' insert column list.
+                Dim myData(47) As String
+                myData(0) = Dr("lpq_ns").ToString
+                myData(1) = Dr("lpq_jenis").ToString
+                myData(2) = Dr("lpq_nama").ToString
+                myData(3) = Dr("lpq_alamat").ToString
+                myData(4) = Dr("lpq_telp").ToString
+                myData(5) = Dr("lpq_provinsi").ToString
+                myData(6) = Dr("lpq_kabupaten").ToString
+                myData(7) = Dr("lpq_kecamatan").ToString
+
+                myData(8) = Dr("kepala_nama").ToString
+                myData(9) = Dr("kepala_jenis_kelamin").ToString
+                myData(10) = Dr("kepala_pendidikan").ToString
+                myData(11) = Dr("kepala_pengalaman").ToString
+
+                myData(12) = Dr("kat_wilayah").ToString
+                myData(13) = Dr("tahun_berdiri").ToString
+                myData(14) = Dr("bagunan_status").ToString
+                myData(15) = Dr("kat_ruang").ToString
+
+                myData(16) = Dr("pembina").ToString
+                myData(17) = Dr("metode").ToString
+                myData(18) = Dr("belajar_ibadah").ToString
+                myData(19) = Dr("belajar_qiroraat").ToString
+                myData(20) = Dr("belajar_seni").ToString
+                myData(21) = Dr("belajar_lain").ToString
+
+                myData(22) = Dr("ust_tidak_lk").ToString
+                myData(23) = Dr("ust_tidak_pr").ToString
+                myData(24) = Dr("ust_ks1_lk").ToString
+                myData(25) = Dr("ust_ks1_pr").ToString
+                myData(26) = Dr("ust_s1_lk").ToString
+                myData(27) = Dr("ust_s1_pr").ToString
+                myData(28) = Dr("ust_bs1_lk").ToString
+                myData(29) = Dr("ust_bs1_pr").ToString
+                myData(30) = Dr("ust_pondok_lk").ToString
+                myData(31) = Dr("ust_pondok_pr").ToString
+
+                myData(32) = Dr("jumlah_rombel").ToString
+
+                myData(33) = Dr("santri_tidak_lk").ToString
+                myData(34) = Dr("santri_tidak_pr").ToString
+                myData(35) = Dr("santri_ra_lk").ToString
+                myData(36) = Dr("santri_ra_pr").ToString
+                myData(37) = Dr("santri_mi_lk").ToString
+                myData(38) = Dr("santri_mi_pr").ToString
+                myData(39) = Dr("santri_mts_lk").ToString
+                myData(40) = Dr("santri_mts_pr").ToString
+                myData(41) = Dr("santri_miskin_lk").ToString
+                myData(42) = Dr("santri_miskin_pr").ToString
+
+                myData(43) = Dr("lulusan").ToString
+
+                myData(44) = Dr("sumber_dana").ToString
+                myData(45) = Dr("operasional").ToString
+                myData(46) = Dr("uiran").ToString
+                myData(47) = Dr("gaji").ToString
+
+
+                ' Rows are appended, so callers clear the grid first.
+                DataGridView1.Rows.Add(myData)
+            End While
+            DbConn.Close()
+
+        Catch ex As Exception
+            MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menghitung rekap data LPQ", MessageBoxButtons.OK, _
+                           MessageBoxIcon.Error)
+
+        Finally
+        End Try
+
+    End Sub
+    Public Sub PersonelHapus()
+
+        Try
+            Dim pesancetak As DialogResult
+
+            ' OK removes every record for the current province, district, year and semester, not
+            ' only the selected row.
+            pesancetak = MsgBox("Anda yakin akan hapus data semester " & myPendataanSemester & "   tahun='" & myPendataanTahun & "  ", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton1, "Hapus Data LPQ")
+            Select Case pesancetak
+                Case Windows.Forms.DialogResult.OK
+
+                    Dim DbConn As OleDbConnection
+                    DbConn = New OleDbConnection(MyconnStr)
+                    MySQL = "delete from lpq_detail " _
+                     & "where cprov=? and  cdist=? and  tahun=? and  semester=? "
+
+                    DbConn = New OleDbConnection(MyconnStr)
+                    DbConn.Open()
+                    Cmd = New OleDbCommand(MySQL, DbConn)
+                    Cmd.Parameters.AddWithValue("@cprov", If(myCprov, ""))
+                    Cmd.Parameters.AddWithValue("@cdist", If(myCdist, ""))
+                    Cmd.Parameters.AddWithValue("@tahun", If(myPendataanTahun, ""))
+                    Cmd.Parameters.AddWithValue("@semester", If(myPendataanSemester, ""))
+                    Cmd.ExecuteNonQuery()
+                    DbConn.Close()
+
+                    MessageBox.Show("Data LPQ telah dihapus.", "Informasi penghapusan data LPQ", MessageBoxButtons.OK, _
+                           MessageBoxIcon.Error)
+
+
+                Case Windows.Forms.DialogResult.Cancel
+
+
+            End Select
+
+        Catch ex As Exception
+            MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menghapus data LPQ", MessageBoxButtons.OK, _
+                           MessageBoxIcon.Error)
+
+        Finally
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' The grids are cleared and reloaded after the delete prompt, so they show the database state
+    ''' whether OK or Cancel was chosen.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PersonelHapus()
+        DataGridView1.Rows.Clear()
+        DataGridView1.Refresh()
+        DataGridView2.Rows.Clear()
+        DataGridView2.Refresh()
+        PersonelLoad()
+        refreshJumlah()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ProgressBar1.Value = 0
+
+        ' PersonelLoad appends, so the grids are cleared to avoid duplicate rows.
+        DataGridView1.Rows.Clear()
+        DataGridView1.Refresh()
+        DataGridView2.Rows.Clear()
+        DataGridView2.Refresh()
+        PersonelLoad()
+        refreshJumlah()
+
+    End Sub
+
+End Class
