@@ -212,8 +212,7 @@ Partial Public Class FrmDataDiniyah
     Dim Var30xx As Integer
 
     ''' <summary>
-    ''' This holds Nothing until an instance is assigned. Any call through hashClass before then
-    ''' throws NullReferenceException.
+    ''' Created with the form, so SimpanDetail can hash through it from the first row on.
     ''' </summary>
-    Dim hashClass As myLogin.MD5Class
+    Dim hashClass As New myLogin.MD5Class
 End Class

@@ -18,7 +18,7 @@ Partial Public Class FrmDataLPQ
     refreshJumlah()
   End Sub
 
-  Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
     Dim dilFile As New OpenFileDialog()
     ' The progress bar is reset before browsing so a finished earlier import doesn't show as
     ' progress for the new file.

@@ -2019,7 +2019,7 @@ Partial Public Class frmPontrenUmum
                 End If
                 If ProgressBar1.Value = 90 Then
                     ProgressBar1.Value = 90
-                Else : ProgressBar1.Value = mulaiBaris
+                Else : ProgressBar1.Value = (mulaiBaris - 7) * 100 \ (jmlFoto - 7)
                 End If
                 Label3.Text = ProgressBar1.Value & " %"
             Next
