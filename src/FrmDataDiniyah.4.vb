@@ -289,8 +289,8 @@ Partial Public Class FrmDataDiniyah
             releaseObject(xsheetHargaBook)
 
 
-            'tampilin file
-            Process.Start("Explorer.exe", Application.StartupPath & "\validasi-Error\")
+            'tampilin file (quoted, with no backslash at its end, so that Mono passes it on whole)
+            Process.Start("Explorer.exe", """" & Application.StartupPath & "\validasi-Error" & """")
 
             ' The full path is shown, and it is the same path used for SaveAs.
             Label5.Text = "Data gagal validasi disimpan di " & pathSourceHeader

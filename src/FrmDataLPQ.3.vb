@@ -274,8 +274,9 @@ Partial Public Class FrmDataLPQ
             releaseObject(excelWb)
             releaseObject(excelWs)
             ' This opens the same folder that file_baru was saved into, so staff can find the
-            ' exported file.
-            System.Diagnostics.Process.Start("Explorer.exe", Application.StartupPath & "\validasi-Error\")
+            ' exported file. The folder is quoted, with no backslash at its end, so that Mono
+            ' passes it on whole as well.
+            System.Diagnostics.Process.Start("Explorer.exe", """" & Application.StartupPath & "\validasi-Error" & """")
             Label5.Text = "Data gagal validasi disimpan di " + file_baru
 
 

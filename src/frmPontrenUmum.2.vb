@@ -88,7 +88,7 @@ Partial Public Class frmPontrenUmum
             releaseObject(excelApp)
             releaseObject(excelWb)
             releaseObject(excelWs)
-            Process.Start("Explorer.exe", Application.StartupPath & "\validasi-Error\")
+            Process.Start("Explorer.exe", """" & Application.StartupPath & "\validasi-Error" & """")
             Label5.Text = "Data gagal validasi disimpan di " & file_baru
         Catch ex As Exception
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menyimpan data gagal validasi PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Error)
