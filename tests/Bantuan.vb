@@ -104,6 +104,27 @@ Public Module Bantuan
         Return CType(f.Controls.Find(nama, True)(0), T)
     End Function
 
+    ''' <summary>Picks the workbook with "..." (Button2) and imports it with "Proses" (Button4); returns the message boxes.</summary>
+    Public Function PilihDanProses(ByVal f As Form, ByVal berkas As String) As List(Of String)
+        Jawab(Sub() Kontrol(Of Button)(f, "Button2").PerformClick(), berkas)
+        Assert.Equal(berkas, Kontrol(Of TextBox)(f, "TextBox1").Text)
+        Assert.True(Kontrol(Of Button)(f, "Button4").Enabled)
+        Return Jawab(Sub() Kontrol(Of Button)(f, "Button4").PerformClick())
+    End Function
+
+    ''' <summary>The workbook saved under another name, with the cells given as (row, column, text) set first (0-based).</summary>
+    Public Function Betulkan(ByVal berkas As String, ByVal ParamArray sel() As Tuple(Of Integer, Integer, String)) As String
+        Dim buku As IWorkbook = BukaWorkbook(berkas)
+        For Each s As Tuple(Of Integer, Integer, String) In sel
+            buku.GetSheetAt(0).GetRow(s.Item1).GetCell(s.Item2).SetCellValue(s.Item3)
+        Next
+        Dim baru As String = Path.Combine(Path.GetTempPath(), "vp-" & Guid.NewGuid().ToString("N") & ".xls")
+        Using t As New FileStream(baru, FileMode.Create)
+            buku.Write(t)
+        End Using
+        Return baru
+    End Function
+
     ''' <summary>A workbook with one sheet of that name, the rows written from row mulai (1-based).</summary>
     Public Function BuatWorkbook(ByVal nama As String, ByVal mulai As Integer, ByVal baris As IEnumerable(Of Object())) As String
         Dim berkas As String = Path.Combine(Path.GetTempPath(), "vp-" & Guid.NewGuid().ToString("N") & ".xls")
