@@ -55,7 +55,8 @@ Public Module Bantuan
     ''' <summary>
     ''' Answers each modal dialog that opens while aksi runs: a message box with the button whose
     ''' text is the next answer (OK when none is left), a file dialog with the next answer as the
-    ''' file name. Returns the captions and texts of the message boxes, in order.
+    ''' file name. Returns the captions with the texts of the message boxes and the file names the
+    ''' file dialogs proposed, in order.
     ''' </summary>
     Public Function Jawab(ByVal aksi As Action, ByVal ParamArray jawaban() As String) As List(Of String)
         Dim pesan As New List(Of String)
@@ -71,6 +72,7 @@ Public Module Bantuan
                                          Tombol(f, kata).PerformClick()
                                      Else
                                          Dim nama As ComboBox = SemuaKontrol(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                         pesan.Add(f.Text & ": " & nama.Text)
                                          nama.Text = kata
                                          CType(f.AcceptButton, Button).PerformClick()
                                      End If
