@@ -1,4 +1,3 @@
-Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Data.OleDb
 Imports System.Collections.Generic
 
@@ -340,21 +339,11 @@ Partial Public Class FrmDataLPQ
 
 
     ''' <summary>
-    ''' Imports the workbook named in TextBox1: every cell of the sheet "LPQ" from row 6, where
-    ''' SimpanGagalvalidasi writes its data, until a row whose first seven cells are empty. Valid rows
-    ''' go to DataGridView1 and the database, failed rows to DataGridView2 and the error workbook.
+    ''' Imports the workbook named in TextBox1: the sheet "LPQ" from row 6, where SimpanGagalvalidasi
+    ''' writes its data. Valid rows go to DataGridView1 and the database, failed rows to DataGridView2
+    ''' and the error workbook.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim i, mulaiBaris, jmlFoto, jmlKolom As Integer
-        Dim isi As Object
-        Dim xlApp As Excel.Application
-        Dim xlBook As Excel.Workbook
-        Dim xlSheet As Excel.Worksheet
-        Dim xlRange As Excel.Range
-        Dim sheet As Object
-        Dim namaSheet As String = "LPQ"
-        Dim ada As Boolean
-
         Try
             Label3.Text = "0.00%"
             If TextBox1.Text = "" Then Exit Sub
@@ -362,98 +351,7 @@ Partial Public Class FrmDataLPQ
             DataGridView1.Refresh()
             DataGridView2.Rows.Clear()
             DataGridView2.Refresh()
-
-            xlApp = New Excel.ApplicationClass
-            xlBook = xlApp.Workbooks.Open(TextBox1.Text)
-            ada = False
-            For Each sheet In xlBook.Sheets
-                If sheet.Name = namaSheet Then ada = True
-            Next
-            If ada = False Then
-                MessageBox.Show("Pastikan file yang diupload benar (nama worksheet sudah sesuai, '" & namaSheet & "').", "Kesalahan nama worksheet", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
-            End If
-
-            xlSheet = xlBook.Worksheets(namaSheet)
-            xlRange = xlSheet.UsedRange
-            jmlFoto = xlRange.Rows.Count
-            jmlKolom = xlRange.Columns.Count
-            ProgressBar1.Maximum = 100
-            ProgressBar1.Value = 0
-            For mulaiBaris = 6 To jmlFoto
-                SetNilaiku()
-                For i = 1 To jmlKolom
-                    isi = xlRange.Cells(mulaiBaris, i).Value
-                    Select Case i
-                        Case 1 : CekNomorStatistik(isi, Var1, StatVar1)
-                        Case 2 : CekTeks(isi, Var2, StatVar2)
-                        Case 3 : CekWajib(isi, Var3, StatVar3, True)
-                        Case 4 : CekTeks(isi, Var4, StatVar4, True)
-                        Case 5 : CekAngkaBoleh(isi, Var5, StatVar5)
-                        Case 6 : CekProvinsi(isi, Var6, StatVar6)
-                        Case 7 : CekKabupaten(isi, Var6, Var7, StatVar7)
-                        Case 8 : CekKecamatan(isi, Var6, Var7, Var8, StatVar8)
-                        Case 9 : CekWajib(isi, Var9, StatVar9)
-                        Case 10 : CekJenisKelamin(isi, Var10, StatVar10)
-                        Case 11 : CekMaster(isi, "mst_pontren_pendidikan", "pendidikan_kd", Var11, StatVar11)
-                        Case 12 : CekMaster(isi, "mst_pontren_pengalaman", "pengalaman_kd", Var12, StatVar12)
-                        Case 13 : CekTeks(isi, Var13, StatVar13)
-                        Case 14 : CekTahun(isi, Var14, StatVar14)
-                        Case 15 : CekMaster(isi, "mst_pontren_status_tanah", "status_tanah_kd", Var15, StatVar15)
-                        Case 16 : CekMaster(isi, "mst_pontren_kategori_ruang", "kategori_ruang_kd", Var16, StatVar16)
-                        Case 17 : CekTeks(isi, Var17, StatVar17)
-                        Case 18 : CekTeks(isi, Var18, StatVar18)
-                        Case 19 : CekTeks(isi, Var19, StatVar19)
-                        Case 20 : CekTeks(isi, Var20, StatVar20)
-                        Case 21 : CekTeks(isi, Var21, StatVar21)
-                        Case 22 : CekTeks(isi, Var22, StatVar22)
-                        Case 23 : CekAngka(isi, Var23, StatVar23)
-                        Case 24 : CekAngka(isi, Var24, StatVar24)
-                        Case 25 : CekAngka(isi, Var25, StatVar25)
-                        Case 26 : CekAngka(isi, Var26, StatVar26)
-                        Case 27 : CekAngka(isi, Var27, StatVar27)
-                        Case 28 : CekAngka(isi, Var28, StatVar28)
-                        Case 29 : CekAngka(isi, Var29, StatVar29)
-                        Case 30 : CekAngka(isi, Var30, StatVar30)
-                        Case 31 : CekAngka(isi, Var31, StatVar31)
-                        Case 32 : CekAngka(isi, Var32, StatVar32)
-                        Case 33 : CekAngka(isi, Var33, StatVar33)
-                        Case 34 : CekAngka(isi, Var34, StatVar34)
-                        Case 35 : CekAngka(isi, Var35, StatVar35)
-                        Case 36 : CekAngka(isi, Var36, StatVar36)
-                        Case 37 : CekAngka(isi, Var37, StatVar37)
-                        Case 38 : CekAngka(isi, Var38, StatVar38)
-                        Case 39 : CekAngka(isi, Var39, StatVar39)
-                        Case 40 : CekAngka(isi, Var40, StatVar40)
-                        Case 41 : CekAngka(isi, Var41, StatVar41)
-                        Case 42 : CekAngka(isi, Var42, StatVar42)
-                        Case 43 : CekAngka(isi, Var43, StatVar43)
-                        Case 44 : CekAngka(isi, Var44, StatVar44)
-                        Case 45 : CekTeks(isi, Var45, StatVar45)
-                        Case 46 : CekAngka(isi, Var46, StatVar46)
-                        Case 47 : CekAngka(isi, Var47, StatVar47)
-                        Case 48 : CekAngka(isi, Var48, StatVar48)
-                    End Select
-                Next
-                If Var1 = "" And Var2 = "" And Var3 = "" And Var4 = "" And Var5 = "" And Var6 = "" And Var7 = "" Then Exit For
-                TampilkanBaris(DataGridView1, DataGridView2, New String() { _
-                    Var1, Var2, Var3, Var4, Var5, Var6, Var7, Var8, Var9, Var10, Var11, Var12, _
-                    Var13, Var14, Var15, Var16, Var17, Var18, Var19, Var20, Var21, Var22, Var23, Var24, _
-                    Var25, Var26, Var27, Var28, Var29, Var30, Var31, Var32, Var33, Var34, Var35, Var36, _
-                    Var37, Var38, Var39, Var40, Var41, Var42, Var43, Var44, Var45, Var46, Var47, Var48}, New String() { _
-                    StatVar1, StatVar2, StatVar3, StatVar4, StatVar5, StatVar6, StatVar7, StatVar8, StatVar9, StatVar10, StatVar11, StatVar12, _
-                    StatVar13, StatVar14, StatVar15, StatVar16, StatVar17, StatVar18, StatVar19, StatVar20, StatVar21, StatVar22, StatVar23, StatVar24, _
-                    StatVar25, StatVar26, StatVar27, StatVar28, StatVar29, StatVar30, StatVar31, StatVar32, StatVar33, StatVar34, StatVar35, StatVar36, _
-                    StatVar37, StatVar38, StatVar39, StatVar40, StatVar41, StatVar42, StatVar43, StatVar44, StatVar45, StatVar46, StatVar47, StatVar48})
-                ProgressBar1.Value = (mulaiBaris - 5) * 100 \ (jmlFoto - 5)
-                Label3.Text = ProgressBar1.Value & " %"
-            Next
-
-            xlBook.Close()
-            xlApp.Quit()
-            releaseObject(xlApp)
-            releaseObject(xlBook)
-            releaseObject(xlSheet)
+            If Not BacaWorkbook(TextBox1.Text, "LPQ", 6, ProgressBar1, Label3, AddressOf BacaBaris) Then Exit Sub
             SimpanDetail()
             If DataGridView2.RowCount > 0 Then
                 SimpanGagalvalidasi()
@@ -467,6 +365,78 @@ Partial Public Class FrmDataLPQ
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan mengupload data LPQ", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Checks one row of the sheet into Var1..Var48 and StatVar1..StatVar48 and shows it in its grid;
+    ''' False for a row whose first seven cells are empty, which ends the import.
+    ''' </summary>
+    Private Function BacaBaris(ByVal isi As Object()) As Boolean
+        SetNilaiku()
+        For i As Integer = 1 To isi.Length
+            Dim sel As Object = isi(i - 1)
+            Select Case i
+                Case 1 : CekNomorStatistik(sel, Var1, StatVar1)
+                Case 2 : CekTeks(sel, Var2, StatVar2)
+                Case 3 : CekWajib(sel, Var3, StatVar3, True)
+                Case 4 : CekTeks(sel, Var4, StatVar4, True)
+                Case 5 : CekAngkaBoleh(sel, Var5, StatVar5)
+                Case 6 : CekProvinsi(sel, Var6, StatVar6)
+                Case 7 : CekKabupaten(sel, Var6, Var7, StatVar7)
+                Case 8 : CekKecamatan(sel, Var6, Var7, Var8, StatVar8)
+                Case 9 : CekWajib(sel, Var9, StatVar9)
+                Case 10 : CekJenisKelamin(sel, Var10, StatVar10)
+                Case 11 : CekMaster(sel, "mst_pontren_pendidikan", "pendidikan_kd", Var11, StatVar11)
+                Case 12 : CekMaster(sel, "mst_pontren_pengalaman", "pengalaman_kd", Var12, StatVar12)
+                Case 13 : CekTeks(sel, Var13, StatVar13)
+                Case 14 : CekTahun(sel, Var14, StatVar14)
+                Case 15 : CekMaster(sel, "mst_pontren_status_tanah", "status_tanah_kd", Var15, StatVar15)
+                Case 16 : CekMaster(sel, "mst_pontren_kategori_ruang", "kategori_ruang_kd", Var16, StatVar16)
+                Case 17 : CekTeks(sel, Var17, StatVar17)
+                Case 18 : CekTeks(sel, Var18, StatVar18)
+                Case 19 : CekTeks(sel, Var19, StatVar19)
+                Case 20 : CekTeks(sel, Var20, StatVar20)
+                Case 21 : CekTeks(sel, Var21, StatVar21)
+                Case 22 : CekTeks(sel, Var22, StatVar22)
+                Case 23 : CekAngka(sel, Var23, StatVar23)
+                Case 24 : CekAngka(sel, Var24, StatVar24)
+                Case 25 : CekAngka(sel, Var25, StatVar25)
+                Case 26 : CekAngka(sel, Var26, StatVar26)
+                Case 27 : CekAngka(sel, Var27, StatVar27)
+                Case 28 : CekAngka(sel, Var28, StatVar28)
+                Case 29 : CekAngka(sel, Var29, StatVar29)
+                Case 30 : CekAngka(sel, Var30, StatVar30)
+                Case 31 : CekAngka(sel, Var31, StatVar31)
+                Case 32 : CekAngka(sel, Var32, StatVar32)
+                Case 33 : CekAngka(sel, Var33, StatVar33)
+                Case 34 : CekAngka(sel, Var34, StatVar34)
+                Case 35 : CekAngka(sel, Var35, StatVar35)
+                Case 36 : CekAngka(sel, Var36, StatVar36)
+                Case 37 : CekAngka(sel, Var37, StatVar37)
+                Case 38 : CekAngka(sel, Var38, StatVar38)
+                Case 39 : CekAngka(sel, Var39, StatVar39)
+                Case 40 : CekAngka(sel, Var40, StatVar40)
+                Case 41 : CekAngka(sel, Var41, StatVar41)
+                Case 42 : CekAngka(sel, Var42, StatVar42)
+                Case 43 : CekAngka(sel, Var43, StatVar43)
+                Case 44 : CekAngka(sel, Var44, StatVar44)
+                Case 45 : CekTeks(sel, Var45, StatVar45)
+                Case 46 : CekAngka(sel, Var46, StatVar46)
+                Case 47 : CekAngka(sel, Var47, StatVar47)
+                Case 48 : CekAngka(sel, Var48, StatVar48)
+            End Select
+        Next
+        If Var1 = "" And Var2 = "" And Var3 = "" And Var4 = "" And Var5 = "" And Var6 = "" And Var7 = "" Then Return False
+        TampilkanBaris(DataGridView1, DataGridView2, New String() { _
+            Var1, Var2, Var3, Var4, Var5, Var6, Var7, Var8, Var9, Var10, Var11, Var12, _
+            Var13, Var14, Var15, Var16, Var17, Var18, Var19, Var20, Var21, Var22, Var23, Var24, _
+            Var25, Var26, Var27, Var28, Var29, Var30, Var31, Var32, Var33, Var34, Var35, Var36, _
+            Var37, Var38, Var39, Var40, Var41, Var42, Var43, Var44, Var45, Var46, Var47, Var48}, New String() { _
+            StatVar1, StatVar2, StatVar3, StatVar4, StatVar5, StatVar6, StatVar7, StatVar8, StatVar9, StatVar10, StatVar11, StatVar12, _
+            StatVar13, StatVar14, StatVar15, StatVar16, StatVar17, StatVar18, StatVar19, StatVar20, StatVar21, StatVar22, StatVar23, StatVar24, _
+            StatVar25, StatVar26, StatVar27, StatVar28, StatVar29, StatVar30, StatVar31, StatVar32, StatVar33, StatVar34, StatVar35, StatVar36, _
+            StatVar37, StatVar38, StatVar39, StatVar40, StatVar41, StatVar42, StatVar43, StatVar44, StatVar45, StatVar46, StatVar47, StatVar48})
+        Return True
+    End Function
 
     ''' <summary>
     ''' Resets Var1 to Var48 and StatVar1 to StatVar48, one per survey column, before each row.
