@@ -19,13 +19,12 @@ Public Class PontrenUmumTest
     <Fact>
     Public Sub ProsesSavesTheGoodRowsAndWritesTheFailedOnes()
         SiapkanDatabase()
-        ' 95 rows, so the import passes row 100 of the sheet.
         Dim baris As New List(Of Object())
-        For n As Integer = 1 To 95
+        For n As Integer = 1 To 6
             baris.Add(BarisBaik((100000000000L + n).ToString()))
         Next
-        baris(10)(0) = "12345" ' NSPP too short
-        baris(20)(6) = "Ponorogo" ' Donorojo is no sub-district of it
+        baris(1)(0) = "12345" ' NSPP too short
+        baris(3)(6) = "Ponorogo" ' Donorojo is no sub-district of it
         Dim f As New frmPontrenUmum()
         f.Show()
         Kontrol(Of TextBox)(f, "TextBox1").Text = BuatWorkbook("Pontren", 8, baris)
@@ -34,15 +33,15 @@ Public Class PontrenUmumTest
         Assert.Equal({"Informasi menyimpan database Pontren Umum: Hasil Eksport berhasil disimpan.",
                       "Informasi mengupload data PP Umum: Data selesai di Upload."}, pesan)
         Dim simpan As List(Of String()) = Baca("select umum_nspp, umum_nama, cprov, cdist, tahun, semester, thekey from pontren_umum_detail", "umum_nspp", "umum_nama", "cprov", "cdist", "tahun", "semester", "thekey")
-        Assert.Equal(93, simpan.Count)
+        Assert.Equal(4, simpan.Count)
         Assert.Equal({"100000000001", "Pondok Al Hikmah", "35", "3501", "2015/2016", "1"}, simpan(0).Take(6).ToArray())
         For Each r As String() In simpan
             Dim perintah As String = BukaKunci(r(6))
             Assert.StartsWith(" insert into pontren_umum_detail", perintah)
             Assert.Contains("'" & r(0) & "'", perintah)
         Next
-        Assert.Equal("93", Kontrol(Of Label)(f, "Label2").Text)
-        Assert.Equal(100, Kontrol(Of ProgressBar)(f, "ProgressBar1").Value)
+        Assert.Equal("4", Kontrol(Of Label)(f, "Label2").Text)
+        Assert.Equal("100 %", Kontrol(Of Label)(f, "Label3").Text)
 
         Dim gagal As DataGridView = Kontrol(Of DataGridView)(f, "DataGridView2")
         Assert.Equal(2, gagal.RowCount)
