@@ -15,6 +15,8 @@ Partial Public Class FrmDataDiniyah
         ' Exports every cell of DataGridView2 to a new workbook and marks the cells whose grid
         ' background is red. It saves the file, opens its folder and shows the path. Any exception
         ' is caught below and shown to the user, and nothing is passed on to the caller.
+        Dim objExcel As Excel.Application = Nothing
+        Dim hargBook As Excel.Workbook = Nothing
         Try
             ' Missing.Value fills the optional template argument, so Workbooks.Add creates a
             ' default blank workbook.
@@ -28,8 +30,8 @@ Partial Public Class FrmDataDiniyah
 
             ' Each export starts its own Excel instance, so Excel must be installed on the machine
             ' that runs this.
-            Dim objExcel As New Excel.Application
-            Dim hargBook As Excel.Workbook = objExcel.Workbooks.Add(MissingValue)
+            objExcel = New Excel.Application
+            hargBook = objExcel.Workbooks.Add(MissingValue)
             ' The sheet is found by name. If the new workbook has no sheet called Sheet1, this
             ' line throws and the export ends in the Catch block.
             Dim xsheetHargaBook As Excel.Worksheet = hargBook.Sheets("Sheet1")
@@ -287,6 +289,7 @@ Partial Public Class FrmDataDiniyah
             releaseObject(objExcel)
             releaseObject(hargBook)
             releaseObject(xsheetHargaBook)
+            hargBook = Nothing : objExcel = Nothing
 
 
             'tampilin file (quoted, with no backslash at its end, so that Mono passes it on whole)
@@ -301,6 +304,9 @@ Partial Public Class FrmDataDiniyah
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menyimpan data gagal validasi Diniyah", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Finally
+            ' When a step fails before the workbook is closed, close it and quit Excel all the same.
+            If hargBook IsNot Nothing Then hargBook.Close() : releaseObject(hargBook)
+            If objExcel IsNot Nothing Then objExcel.Quit() : releaseObject(objExcel)
         End Try
 
     End Sub

@@ -46,7 +46,7 @@ Partial Public Class FrmDataDiniyah
             hashIV = hashClass.GetMd5Hash(Now() & Now())
             oDate = System.DateTime.Now
             offset = generator.Next(1000000, 9999999)
-            InputQuery = InputQuery & ",  date(), '" & myRealname & "', '" & myCprov & "', '" & myCdist & "', '" & myPendataanTahun & "', '" & myPendataanSemester & "', 'kuncigembok' ); "
+            InputQuery = InputQuery & ",  date(), '" & Replace(myRealname, "'", "''") & "', '" & myCprov & "', '" & myCdist & "', '" & myPendataanTahun & "', '" & myPendataanSemester & "', 'kuncigembok' ); "
             InputQuery = MySQL & InputQuery
             InputQuery = InputQuery.Replace("niprandom", myNomorRecord & offset)
 

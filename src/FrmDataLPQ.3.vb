@@ -12,6 +12,9 @@ Partial Public Class FrmDataLPQ
     ''' opened.
     ''' </summary>
     Private Sub SimpanGagalvalidasi()
+        'Define variable (Excel objects) untuk off Excel
+        Dim excelApp As Excel.Application = Nothing
+        Dim excelWb As Excel.Workbook = Nothing
 
         Try
             Dim baris, kolom As Integer
@@ -23,9 +26,6 @@ Partial Public Class FrmDataLPQ
             ' Missing.Value tells the COM call that the optional argument is omitted, so
             ' Workbooks.Add uses its default.
             missing = Reflection.Missing.Value
-            'Define variable (Excel objects) untuk off Excel
-            Dim excelApp As Excel.Application
-            Dim excelWb As Excel.Workbook
             Dim excelWs As Excel.Worksheet
             'Instantiate 'dynamic' variables of the Excel class
             excelApp = New Excel.ApplicationClass
@@ -273,6 +273,7 @@ Partial Public Class FrmDataLPQ
             releaseObject(excelApp)
             releaseObject(excelWb)
             releaseObject(excelWs)
+            excelWb = Nothing : excelApp = Nothing
             ' This opens the same folder that file_baru was saved into, so staff can find the
             ' exported file. The folder is quoted, with no backslash at its end, so that Mono
             ' passes it on whole as well.
@@ -285,7 +286,9 @@ Partial Public Class FrmDataLPQ
             ' its previous text.
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menyimpan data gagal validasi LPQ", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-
+            ' When the save fails, the workbook is still open: close it and quit Excel all the same.
+            If excelWb IsNot Nothing Then excelWb.Close() : releaseObject(excelWb)
+            If excelApp IsNot Nothing Then excelApp.Quit() : releaseObject(excelApp)
         End Try
     End Sub
 

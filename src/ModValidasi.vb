@@ -118,39 +118,42 @@ Public Module ModValidasi
     ''' Reads the sheet namaSheet of the workbook from row mulai on, as frmPontrenUmum.Button4_Click
     ''' does, handing each row's cells to bacaBaris until it answers False; bar and persen show the
     ''' share of rows done. Without that sheet it shows an error box naming it and answers False.
+    ''' The workbook is closed and Excel quits however the reading ends, an error included.
     ''' </summary>
     Public Function BacaWorkbook(ByVal berkas As String, ByVal namaSheet As String, ByVal mulai As Integer, ByVal bar As ProgressBar, ByVal persen As Label, ByVal bacaBaris As Func(Of Object(), Boolean)) As Boolean
         Dim xlApp As Excel.Application = New Excel.ApplicationClass
-        Dim xlBook As Excel.Workbook = xlApp.Workbooks.Open(berkas)
-        Dim ada As Boolean = False
-        For Each sheet As Object In xlBook.Sheets
-            If sheet.Name = namaSheet Then ada = True
-        Next
-        If ada = False Then
-            MessageBox.Show("Pastikan file yang diupload benar (nama worksheet sudah sesuai, '" & namaSheet & "').", "Kesalahan nama worksheet", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return False
-        End If
-
-        Dim xlSheet As Excel.Worksheet = xlBook.Worksheets(namaSheet)
-        Dim xlRange As Excel.Range = xlSheet.UsedRange
-        Dim jmlFoto As Integer = xlRange.Rows.Count
-        Dim isi(xlRange.Columns.Count - 1) As Object
-        bar.Maximum = 100
-        bar.Value = 0
-        For mulaiBaris As Integer = mulai To jmlFoto
-            For i As Integer = 1 To isi.Length
-                isi(i - 1) = xlRange.Cells(mulaiBaris, i).Value
+        Dim xlBook As Excel.Workbook = Nothing
+        Try
+            xlBook = xlApp.Workbooks.Open(berkas)
+            Dim ada As Boolean = False
+            For Each sheet As Object In xlBook.Sheets
+                If sheet.Name = namaSheet Then ada = True
             Next
-            If Not bacaBaris(isi) Then Exit For
-            bar.Value = (mulaiBaris - mulai + 1) * 100 \ (jmlFoto - mulai + 1)
-            persen.Text = bar.Value & " %"
-        Next
-        xlBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlBook)
-        releaseObject(xlSheet)
-        Return True
+            If ada = False Then
+                MessageBox.Show("Pastikan file yang diupload benar (nama worksheet sudah sesuai, '" & namaSheet & "').", "Kesalahan nama worksheet", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
+
+            Dim xlRange As Excel.Range = xlBook.Worksheets(namaSheet).UsedRange
+            Dim jmlFoto As Integer = xlRange.Rows.Count
+            Dim isi(xlRange.Columns.Count - 1) As Object
+            bar.Maximum = 100
+            bar.Value = 0
+            For mulaiBaris As Integer = mulai To jmlFoto
+                For i As Integer = 1 To isi.Length
+                    isi(i - 1) = xlRange.Cells(mulaiBaris, i).Value
+                Next
+                If Not bacaBaris(isi) Then Exit For
+                bar.Value = (mulaiBaris - mulai + 1) * 100 \ (jmlFoto - mulai + 1)
+                persen.Text = bar.Value & " %"
+            Next
+            Return True
+        Finally
+            If xlBook IsNot Nothing Then xlBook.Close()
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlBook)
+        End Try
     End Function
 
     ''' <summary>

@@ -57,11 +57,13 @@ Partial Public Class frmPontrenUmum
     ''' and puts the path in Label5.
     ''' </summary>
     Private Sub SimpanGagalvalidasi()
+        Dim excelApp As Excel.Application = Nothing
+        Dim excelWb As Excel.Workbook = Nothing
         Try
             Dim file_baru As String = Application.StartupPath & "\validasi-Error\Validasi PP Umum (error) " & _
                     myID & " -- " & Now.ToString("ddMMyyyy") & ".xls"
-            Dim excelApp As New Excel.Application
-            Dim excelWb As Excel.Workbook = excelApp.Workbooks.Add(System.Reflection.Missing.Value)
+            excelApp = New Excel.Application
+            excelWb = excelApp.Workbooks.Add(System.Reflection.Missing.Value)
             Dim excelWs As Excel.Worksheet = excelWb.Sheets("Sheet1")
 
             excelWs.Cells(1, 1).value = "'Format Pendataan Pondok Pesantren Umum (Baca Petunjuk Pengisian Data pada Sheet 'PETUNJUK'dengan seksama !!)"
@@ -88,10 +90,14 @@ Partial Public Class frmPontrenUmum
             releaseObject(excelApp)
             releaseObject(excelWb)
             releaseObject(excelWs)
+            excelWb = Nothing : excelApp = Nothing
             Process.Start("Explorer.exe", """" & Application.StartupPath & "\validasi-Error" & """")
             Label5.Text = "Data gagal validasi disimpan di " & file_baru
         Catch ex As Exception
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menyimpan data gagal validasi PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If excelWb IsNot Nothing Then excelWb.Close() : releaseObject(excelWb)
+            If excelApp IsNot Nothing Then excelApp.Quit() : releaseObject(excelApp)
         End Try
     End Sub
 End Class

@@ -20,8 +20,8 @@ Partial Public Class frmPontrenUmum
 
         Dim xlRange As Excel.Range
 
-        Dim xlApp As Excel.Application
-        Dim xlBook As Excel.Workbook
+        Dim xlApp As Excel.Application = Nothing
+        Dim xlBook As Excel.Workbook = Nothing
         Dim xlSheet As Excel.Worksheet
         Dim sheet As Object
         Dim namaSheet As String
@@ -90,7 +90,7 @@ Partial Public Class frmPontrenUmum
                         StatVar3 = "0"
                         If Not IsDBNull(NilaiNya.value) Then
                             Var3 = NilaiNya.value
-                            If IsNumeric(Var3) And (Var3 = 1 Or Var3 = 2) Then
+                            If IsNumeric(Var3) AndAlso (Var3 = 1 Or Var3 = 2) Then
                                 StatVar3 = "1"
                             End If
                         End If
@@ -268,7 +268,7 @@ Partial Public Class frmPontrenUmum
                         StatVar19 = "0"
                         If Not IsDBNull(NilaiNya.value) Then
                             Var19 = NilaiNya.value
-                            If IsNumeric(Var19) And (Var19 = 1 Or Var19 = 2) Then
+                            If IsNumeric(Var19) AndAlso (Var19 = 1 Or Var19 = 2) Then
                                 StatVar19 = "1"
                             End If
                         End If
@@ -900,7 +900,7 @@ Partial Public Class frmPontrenUmum
                         StatVar68 = "0"
                         If Not IsDBNull(NilaiNya.value) Then
                             Var68 = NilaiNya.value
-                            If IsNumeric(Var68) And (Var68 = 1 Or Var68 = 0) Then
+                            If IsNumeric(Var68) AndAlso (Var68 = 1 Or Var68 = 0) Then
                                 StatVar68 = "1"
                             End If
                         End If
@@ -985,7 +985,7 @@ Partial Public Class frmPontrenUmum
                         StatVar74 = "0"
                         If Not IsDBNull(NilaiNya.value) Then
                             Var74 = NilaiNya.value
-                            If IsNumeric(Var74) And (Var74 = 1 Or Var74 = 0) Then
+                            If IsNumeric(Var74) AndAlso (Var74 = 1 Or Var74 = 0) Then
                                 StatVar74 = "1"
                             End If
                         End If
@@ -1070,7 +1070,7 @@ Partial Public Class frmPontrenUmum
                         StatVar80 = "0"
                         If Not IsDBNull(NilaiNya.value) Then
                             Var80 = NilaiNya.value
-                            If IsNumeric(Var80) And (Var80 = 1 Or Var80 = 0) Then
+                            If IsNumeric(Var80) AndAlso (Var80 = 1 Or Var80 = 0) Then
                                 StatVar80 = "1"
                             End If
                         End If
@@ -1155,7 +1155,7 @@ Partial Public Class frmPontrenUmum
                         StatVar86 = "0"
                         If Not IsDBNull(NilaiNya.value) Then
                             Var86 = NilaiNya.value
-                            If IsNumeric(Var86) And (Var86 = 1 Or Var86 = 0) Then
+                            If IsNumeric(Var86) AndAlso (Var86 = 1 Or Var86 = 0) Then
                                 StatVar86 = "1"
                             End If
                         End If
@@ -2030,6 +2030,7 @@ Partial Public Class frmPontrenUmum
             releaseObject(xlApp)
             releaseObject(xlBook)
             releaseObject(xlSheet)
+            xlBook = Nothing : xlApp = Nothing
             SimpanDetail()
             If DataGridView2.RowCount > 0 Then
                 SimpanGagalvalidasi()
@@ -2040,6 +2041,9 @@ Partial Public Class frmPontrenUmum
         Catch ex As Exception
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan mengupload data PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            ' A wrong sheet or an error while reading leaves the workbook open: close it and quit Excel.
+            If xlBook IsNot Nothing Then xlBook.Close() : releaseObject(xlBook)
+            If xlApp IsNot Nothing Then xlApp.Quit() : releaseObject(xlApp)
             refreshJumlah()
         End Try
     End Sub

@@ -154,6 +154,16 @@ Public Module Bantuan
         End Using
     End Function
 
+    ''' <summary>Whether nothing holds the file open, as Excel holds a workbook until it is closed.</summary>
+    Public Function Bebas(ByVal berkas As String) As Boolean
+        Try
+            File.Open(berkas, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+            Return True
+        Catch ex As IOException
+            Return False
+        End Try
+    End Function
+
     Public Function Merah(ByVal sel As ICell) As Boolean
         Return sel IsNot Nothing AndAlso sel.CellStyle.FillForegroundColor = IndexedColors.Red.Index AndAlso sel.CellStyle.FillPattern = FillPattern.SolidForeground
     End Function

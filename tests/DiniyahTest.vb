@@ -24,17 +24,18 @@ Public Class DiniyahTest
     <Fact>
     Public Sub ProsesSavesTheGoodRowsAndTheErrorWorkbookImportsAgainOnceCorrected()
         SiapkanDatabase()
+        myRealname = "Nur'aini"
         Dim baris As Object()() = {BarisBaik("200000000001"), BarisBaik("200000000002"), BarisBaik("200000000003")}
         baris(1)(15) = "W"
         Dim f As FrmDataDiniyah = Buka()
         Dim pesan As List(Of String) = PilihDanProses(f, BuatWorkbook("Diniyah", 7, baris))
 
         Assert.Equal({"Informasi menyimpan database Diniyah: Hasil Eksport berhasil disimpan.", "Informasi mengupload data Diniyah: Data selesai di Upload."}, pesan)
-        Dim simpan As List(Of String()) = Baca("select diniyah_ns, diniyah_nama, diniyah_kabupaten, lat, cprov, cdist, tahun, semester, thekey from diniyah_detail order by diniyah_ns",
-                                               "diniyah_ns", "diniyah_nama", "diniyah_kabupaten", "lat", "cprov", "cdist", "tahun", "semester", "thekey")
+        Dim simpan As List(Of String()) = Baca("select diniyah_ns, diniyah_nama, diniyah_kabupaten, lat, cprov, cdist, tahun, semester, create_by, thekey from diniyah_detail order by diniyah_ns",
+                                               "diniyah_ns", "diniyah_nama", "diniyah_kabupaten", "lat", "cprov", "cdist", "tahun", "semester", "create_by", "thekey")
         Assert.Equal({"200000000001", "200000000003"}, simpan.Select(Function(r) r(0)))
-        Assert.Equal({"Madin Al Ikhlas", "Pacitan", "-8.1", "35", "3501", "2015/2016", "1"}, simpan(0).Skip(1).Take(7))
-        Dim perintah As String = BukaKunci(simpan(0)(8))
+        Assert.Equal({"Madin Al Ikhlas", "Pacitan", "-8.1", "35", "3501", "2015/2016", "1", "Nur'aini"}, simpan(0).Skip(1).Take(8))
+        Dim perintah As String = BukaKunci(simpan(0)(9))
         Assert.StartsWith(" insert into diniyah_detail", perintah)
         Assert.Contains("'200000000001' ", perintah)
         Assert.Equal("2", Kontrol(Of Label)(f, "Label2").Text)
@@ -124,8 +125,10 @@ Public Class DiniyahTest
     Public Sub ProsesStopsWithoutTheDiniyahSheet()
         SiapkanDatabase()
         Dim f As FrmDataDiniyah = Buka()
-        Dim pesan As List(Of String) = PilihDanProses(f, BuatWorkbook("LPQ", 7, {BarisBaik("200000000001")}))
+        Dim berkas As String = BuatWorkbook("LPQ", 7, {BarisBaik("200000000001")})
+        Dim pesan As List(Of String) = PilihDanProses(f, berkas)
         Assert.Equal({"Kesalahan nama worksheet: Pastikan file yang diupload benar (nama worksheet sudah sesuai, 'Diniyah')."}, pesan)
+        Assert.True(Bebas(berkas))
         Assert.Empty(Baca("select diniyah_ns from diniyah_detail", "diniyah_ns"))
         f.Close()
     End Sub

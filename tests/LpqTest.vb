@@ -141,9 +141,11 @@ Public Class LpqTest
     Public Sub ProsesDoesNothingWithoutAPathAndStopsWithoutTheLpqSheet()
         SiapkanDatabase()
         Dim f As FrmDataLPQ = Buka()
-        Jawab(Sub() Kontrol(Of Button)(f, "Button2").PerformClick(), BuatWorkbook("Sheet1", 6, {BarisBaik("100000000001")}))
+        Dim berkas As String = BuatWorkbook("Sheet1", 6, {BarisBaik("100000000001")})
+        Jawab(Sub() Kontrol(Of Button)(f, "Button2").PerformClick(), berkas)
         Dim pesan As List(Of String) = Jawab(Sub() Kontrol(Of Button)(f, "Button4").PerformClick())
         Assert.Equal({"Kesalahan nama worksheet: Pastikan file yang diupload benar (nama worksheet sudah sesuai, 'LPQ')."}, pesan)
+        Assert.True(Bebas(berkas))
         Assert.Equal(0, Kontrol(Of DataGridView)(f, "DataGridView1").RowCount)
 
         Kontrol(Of TextBox)(f, "TextBox1").Text = ""

@@ -3,7 +3,8 @@
 ' program calls, and hands the work on to NPOI. As Excel does: a new workbook holds one sheet
 ' named "Sheet1"; a string that starts with an apostrophe is stored as text without it; a number
 ' reads back as Double and an empty cell as Nothing; UsedRange starts at A1; ColorIndex 3 fills
-' the cell red; SaveAs writes the .xls format. Workbooks.Open reads .xls and .xlsx.
+' the cell red; SaveAs writes the .xls format. Workbooks.Open reads .xls and .xlsx and, as Excel
+' does, holds the file (others may read it, not write it) until the workbook is closed.
 Imports System.IO
 Imports NPOI.HSSF.UserModel
 Imports NPOI.SS.UserModel
@@ -29,18 +30,22 @@ Namespace Microsoft.Office.Interop.Excel
         End Function
 
         Public Function Open(ByVal Filename As String) As Workbook
+            Dim buku As IWorkbook
             Using berkas As New FileStream(Filename, FileMode.Open, FileAccess.Read)
-                Return New Workbook(WorkbookFactory.Create(berkas))
+                buku = WorkbookFactory.Create(berkas)
             End Using
+            Return New Workbook(buku, New FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.Read))
         End Function
     End Class
 
     Public Class Workbook
         Friend ReadOnly Buku As IWorkbook
         Friend MerahStyle As ICellStyle
+        Private ReadOnly Berkas As FileStream
 
-        Friend Sub New(ByVal buku As IWorkbook)
+        Friend Sub New(ByVal buku As IWorkbook, Optional ByVal berkas As FileStream = Nothing)
             Me.Buku = buku
+            Me.Berkas = berkas
         End Sub
 
         Public ReadOnly Property Sheets As Sheets
@@ -57,6 +62,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Sub Close()
             Buku.Close()
+            If Berkas IsNot Nothing Then Berkas.Close()
         End Sub
     End Class
 
