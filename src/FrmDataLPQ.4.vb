@@ -5,6 +5,7 @@ Partial Public Class FrmDataLPQ
     Inherits System.Windows.Forms.Form
 
     Public Sub SimpanDetail()
+        Dim DbConn As OleDbConnection = Nothing
         Try
             Dim sSQL As String
             Dim ssnoagenda As String
@@ -17,7 +18,6 @@ Partial Public Class FrmDataLPQ
             Dim myKunciRandom2 As String
 
             Dim DbCmd As OleDbCommand
-            Dim DbConn As OleDbConnection
 
             sSQL = ""
             ssnipkepsek = ""
@@ -54,10 +54,10 @@ Partial Public Class FrmDataLPQ
                         ssnoagenda = ssnoagenda.ToString().Replace(":", "")
                         ssnoagenda = ssnoagenda.ToString().Replace(" ", "")
                     End If
-                    ' Column 1's value is appended with "/" removed. This makes records created in
-                    ' the same second differ by type.
+                    ' Column 1's value is appended with "/" removed (an empty cell adds nothing). This
+                    ' makes records created in the same second differ by type.
                     If xy = "1" Then
-                        ssnoagenda = ssnoagenda & DataGridView1.Item(xy, df).Value.ToString().Replace("/", "")
+                        ssnoagenda = ssnoagenda & Convert.ToString(DataGridView1.Item(xy, df).Value).Replace("/", "")
                     End If
 
                     ' An empty cell is stored as an empty string, so every column still gets a
@@ -157,14 +157,15 @@ Partial Public Class FrmDataLPQ
                            MessageBoxIcon.Error)
 
         Finally
+            If DbConn IsNot Nothing Then DbConn.Close()
         End Try
 
     End Sub
     Public Sub PersonelLoad()
+        Dim DbConn As OleDbConnection = Nothing
 
         Try
 
-            Dim DbConn As OleDbConnection
             Dim TipeSimpan As String
             DbConn = New OleDbConnection(MyconnStr)
             TipeSimpan = "0"
@@ -253,10 +254,12 @@ Partial Public Class FrmDataLPQ
                            MessageBoxIcon.Error)
 
         Finally
+            If DbConn IsNot Nothing Then DbConn.Close()
         End Try
 
     End Sub
     Public Sub PersonelHapus()
+        Dim DbConn As OleDbConnection = Nothing
 
         Try
             Dim pesancetak As DialogResult
@@ -267,7 +270,6 @@ Partial Public Class FrmDataLPQ
             Select Case pesancetak
                 Case Windows.Forms.DialogResult.OK
 
-                    Dim DbConn As OleDbConnection
                     DbConn = New OleDbConnection(MyconnStr)
                     MySQL = "delete from lpq_detail " _
                      & "where cprov=? and  cdist=? and  tahun=? and  semester=? "
@@ -283,7 +285,7 @@ Partial Public Class FrmDataLPQ
                     DbConn.Close()
 
                     MessageBox.Show("Data LPQ telah dihapus.", "Informasi penghapusan data LPQ", MessageBoxButtons.OK, _
-                           MessageBoxIcon.Error)
+                           MessageBoxIcon.Information)
 
 
                 Case Windows.Forms.DialogResult.Cancel
@@ -296,6 +298,7 @@ Partial Public Class FrmDataLPQ
                            MessageBoxIcon.Error)
 
         Finally
+            If DbConn IsNot Nothing Then DbConn.Close()
         End Try
 
     End Sub

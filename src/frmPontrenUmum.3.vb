@@ -164,10 +164,10 @@ Partial Public Class frmPontrenUmum
     ''' Appends the stored rows for the current province, district, year and semester to the grid.
     ''' </summary>
     Sub PPUmumLoad()
+        Dim MyCon As OleDbConnection = Nothing
         Try
             'membuat koneksi baru
 
-            Dim MyCon As OleDbConnection
             Dim Masukan As String = "0"
             MyCon = New OleDbConnection(MyconnStr)
             ' Nothing here clears the grid, so loading twice lists each row twice.
@@ -324,6 +324,7 @@ Partial Public Class frmPontrenUmum
             ' grid.
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menghitung rekap data PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If MyCon IsNot Nothing Then MyCon.Close()
         End Try
     End Sub
 
@@ -393,6 +394,7 @@ Partial Public Class frmPontrenUmum
     ''' confirms.
     ''' </summary>
     Sub PPUmumHapus()
+        Dim MyCon As OleDbConnection = Nothing
         Try
             Dim hasil As DialogResult
             ' The prompt names only the semester and year, but the delete also filters on province
@@ -400,7 +402,6 @@ Partial Public Class frmPontrenUmum
             hasil = MsgBox("Anda yakin akan hapus data semester " & myPendataanSemester _
                            & "   tahun='" & myPendataanTahun _
                            & "  ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Hapus Data LPQ")
-            Dim MyCon As OleDbConnection
             ' Only OK deletes; Cancel or closing the box leaves the data as it is.
             Select Case hasil
                 Case System.Windows.Forms.DialogResult.OK
@@ -417,7 +418,7 @@ Partial Public Class frmPontrenUmum
                     Cmd = New OleDbCommand(MySQL, MyCon)
                     Cmd.ExecuteNonQuery()
                     MyCon.Close()
-                    MessageBox.Show("Data PP Umum telah dihapus.", "Informasi penghapusan data PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Data PP Umum telah dihapus.", "Informasi penghapusan data PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Case Else
 
             End Select
@@ -425,6 +426,7 @@ Partial Public Class frmPontrenUmum
         Catch ex As Exception
             MessageBox.Show("Kesalahan : " & ex.Message, "Kesalahan dalam menghapus data PP Umum", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If MyCon IsNot Nothing Then MyCon.Close()
         End Try
     End Sub
 End Class
