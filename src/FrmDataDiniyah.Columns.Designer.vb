@@ -1,5 +1,4 @@
 Partial Class FrmDataDiniyah
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents Column47 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column39 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -6,7 +6,6 @@ Imports System.Math
 
 
 Partial Public Class FrmDataDiniyah
-    Inherits Form
 
 #Region "Procedure"
 

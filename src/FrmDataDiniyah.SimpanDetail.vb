@@ -1,5 +1,4 @@
 Partial Public Class FrmDataDiniyah
-    Inherits System.Windows.Forms.Form
 
     Sub SimpanDetail()
 

@@ -5,7 +5,6 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Runtime.InteropServices.Marshal
 
 Partial Public Class FrmDataDiniyah
-    Inherits Form
 
 
 #Region "fungsi"

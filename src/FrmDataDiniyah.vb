@@ -2,7 +2,6 @@ Imports System.Data.OleDb
 Imports Excel = Microsoft.Office.Interop.Excel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmDataDiniyah
-    Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

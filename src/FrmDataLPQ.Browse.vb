@@ -1,5 +1,4 @@
 Partial Public Class FrmDataLPQ
-    Inherits System.Windows.Forms.Form
 
   ''' <summary>
   ''' The import button stays off until a workbook is picked. Both grids are cleared before

@@ -2,7 +2,6 @@ Imports System.Data.OleDb
 Imports System.Collections.Generic
 
 Partial Public Class FrmDataLPQ
-    Inherits System.Windows.Forms.Form
 
     Public Sub SimpanDetail()
         Dim DbConn As OleDbConnection = Nothing

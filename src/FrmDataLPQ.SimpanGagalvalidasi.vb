@@ -3,7 +3,6 @@ Imports System.Data.SqlClient
 Imports Microsoft.Office.Interop
 
 Partial Public Class FrmDataLPQ
-    Inherits Form
 
     ''' <summary>
     ''' Exports the rows of DataGridView2 to a new Excel workbook. A title goes in row 1, column

@@ -4,7 +4,6 @@ Imports myLogin
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmDataLPQ
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Every WithEvents control and column field stays Nothing until InitializeComponent assigns

@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class frmPontrenUmum
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Saves every grid row as its own insert into pontren_umum_detail, then shows one success

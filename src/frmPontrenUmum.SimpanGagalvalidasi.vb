@@ -1,6 +1,5 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class frmPontrenUmum
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView

@@ -7,7 +7,6 @@ Imports VB = Microsoft.VisualBasic
 
 
 Partial Public Class frmPontrenUmum
-    Inherits System.Windows.Forms.Form
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim i As Integer
