@@ -5,7 +5,7 @@ Partial Public Class FrmDataLPQ
   ''' PersonelLoad and refreshJumlah run, so earlier rows never remain on screen when the form
   ''' opens.
   ''' </summary>
-  Private Sub FrmDataPTK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub FrmDataLPQ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Button4.Enabled = False
     Label5.Text = " "
     Label3.Text = " 0 % "
@@ -37,10 +37,8 @@ Partial Public Class FrmDataLPQ
 
     If dilFile.ShowDialog() = DialogResult.OK Then
 
-      Dim filenya As String
-      filenya = dilFile.FileName
       ' TextBox1 keeps the full path of the chosen workbook. It is set before Button4 is enabled.
-      TextBox1.Text = filenya
+      TextBox1.Text = dilFile.FileName
       Button4.Enabled = True
     End If
   End Sub

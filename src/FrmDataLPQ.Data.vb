@@ -7,27 +7,23 @@ Partial Public Class FrmDataLPQ
         Dim DbConn As OleDbConnection = Nothing
         Try
             Dim sSQL As String
-            Dim ssnoagenda As String
-            Dim ssnipkepsek As String
-            Dim MyKuncigembok As String
-            Dim MyKuncigembokMath As String
-            Dim MyTeks As String
+            Dim myNomorRecord As String
+            Dim nilai As String
+            Dim hashKey As String
+            Dim hashIV As String
             Dim myTeksEnkrip As String
             Dim myKunciRandom1 As String
             Dim myKunciRandom2 As String
 
-            Dim DbCmd As OleDbCommand
-
             sSQL = ""
-            ssnipkepsek = ""
-            ssnoagenda = ""
+            nilai = ""
+            myNomorRecord = ""
             myKunciRandom1 = ""
             myKunciRandom2 = ""
             myTeksEnkrip = ""
             Dim Rand As New Random
 
             DbConn = New OleDbConnection(MyconnStr)
-            DbCmd = New OleDbCommand
             'detil -----------------
 
             For df As Integer = 0 To DataGridView1.Rows.Count - 1
@@ -48,42 +44,42 @@ Partial Public Class FrmDataLPQ
 
                     ' Column 0 starts the record number from the current time with "/", ":" and
                     ' spaces removed. The result follows the culture's date format.
-                    If xy = "0" Then
-                        ssnoagenda = Now.ToString().Replace("/", "")
-                        ssnoagenda = ssnoagenda.ToString().Replace(":", "")
-                        ssnoagenda = ssnoagenda.ToString().Replace(" ", "")
+                    If xy = 0 Then
+                        myNomorRecord = Now.ToString().Replace("/", "")
+                        myNomorRecord = myNomorRecord.Replace(":", "")
+                        myNomorRecord = myNomorRecord.Replace(" ", "")
                     End If
                     ' Column 1's value is appended with "/" removed (an empty cell adds nothing). This
                     ' makes records created in the same second differ by type.
-                    If xy = "1" Then
-                        ssnoagenda = ssnoagenda & Convert.ToString(DataGridView1.Item(xy, df).Value).Replace("/", "")
+                    If xy = 1 Then
+                        myNomorRecord = myNomorRecord & Convert.ToString(DataGridView1.Item(xy, df).Value).Replace("/", "")
                     End If
 
                     ' An empty cell is stored as an empty string, so every column still gets a
                     ' value.
                     If DataGridView1.Item(xy, df).Value Is Nothing Then
-                        ssnipkepsek = ""
+                        nilai = ""
                     Else
-                        ssnipkepsek = DataGridView1.Item(xy, df).Value
+                        nilai = DataGridView1.Item(xy, df).Value
 
                     End If
-                    nilaiKolom.Add(ssnipkepsek.ToString())
+                    nilaiKolom.Add(nilai)
                     ' One "?" per grid column, after the leading "?" for nomorrecord. Placeholders
                     ' therefore total ColumnCount + 1.
                     sParam = sParam & ", ?"
                     ' Doubling quotes only affects the literal text. The parameter value was
                     ' already added unescaped.
-                    ssnipkepsek = ssnipkepsek.ToString().Replace("'", "''")
+                    nilai = nilai.Replace("'", "''")
 
-                    sSQL = sSQL & ", '" & ssnipkepsek & "' "
+                    sSQL = sSQL & ", '" & nilai & "' "
 
                 Next
 
                 'key pertama
-                MyKuncigembok = hashClass.GetMd5Hash(Now)
+                hashKey = hashClass.GetMd5Hash(Now)
                 'key kedua
 
-                MyKuncigembokMath = hashClass.GetMd5Hash(Now & Now)
+                hashIV = hashClass.GetMd5Hash(Now & Now)
 
 
                 Dim myTanggal As Date = DateTime.Now
@@ -95,29 +91,24 @@ Partial Public Class FrmDataLPQ
 
                 ' Must produce the same value as @nomorrecord. Otherwise the encrypted text would
                 ' not describe the stored row.
-                sSQL = sSQL.Replace("niprandom", ssnoagenda & myRandom)
+                sSQL = sSQL.Replace("niprandom", myNomorRecord & myRandom)
 
-                Dim nMTickMiliS As Long = myTanggal.Ticks
-                Dim sMTickMiliS As String = nMTickMiliS.ToString()
                 ' The first five digits of the 18-digit tick count.
-                myKunciRandom1 = sMTickMiliS.Substring(0, 5)
+                myKunciRandom1 = myTanggal.Ticks.ToString().Substring(0, 5)
 
-                Dim nMilis As Integer = myTanggal.Millisecond
-                Dim sMilis As String = nMilis.ToString()
                 ' The first digit of the millisecond, so 7 and 742 both give "7".
-                myKunciRandom2 = sMilis.Substring(0, 1)
+                myKunciRandom2 = myTanggal.Millisecond.ToString().Substring(0, 1)
 
 
-                MyTeks = sSQL
                 ' Encrypted while the text still holds the 'kuncigembok' placeholder, before the
                 ' key is substituted.
-                myTeksEnkrip = EncryptRJ256(MyKuncigembok, MyKuncigembokMath, MyTeks)
+                myTeksEnkrip = EncryptRJ256(hashKey, hashIV, sSQL)
 
                 ' Layout: r2 (1 char) + r1 (5 chars) + key1 + ciphertext + key2 + r1 + r2. Both
                 ' ends mirror each other, so six characters can be stripped from each side.
-                ssnipkepsek = myKunciRandom2 & myKunciRandom1 & MyKuncigembok & myTeksEnkrip & MyKuncigembokMath & myKunciRandom1 & myKunciRandom2  'cukup tukar posisi
+                nilai = myKunciRandom2 & myKunciRandom1 & hashKey & myTeksEnkrip & hashIV & myKunciRandom1 & myKunciRandom2  'cukup tukar posisi
 
-                sSQL = sSQL.Replace("kuncigembok", ssnipkepsek)
+                sSQL = sSQL.Replace("kuncigembok", nilai)
 
 
                 ' date() is evaluated by the database for create_date and takes no parameter. The
@@ -129,7 +120,7 @@ Partial Public Class FrmDataLPQ
                 ' OleDb binds parameters by position and ignores their names. The AddWithValue
                 ' order must match the "?" order exactly.
                 Cmd = New OleDbCommand(sInsert, DbConn)
-                Cmd.Parameters.AddWithValue("@nomorrecord", ssnoagenda & myRandom)
+                Cmd.Parameters.AddWithValue("@nomorrecord", myNomorRecord & myRandom)
                 For ip As Integer = 0 To nilaiKolom.Count - 1
                     Cmd.Parameters.AddWithValue("@p" & ip, nilaiKolom(ip))
                 Next
@@ -139,7 +130,7 @@ Partial Public Class FrmDataLPQ
                 Cmd.Parameters.AddWithValue("@cdist", If(myCdist, ""))
                 Cmd.Parameters.AddWithValue("@tahun", If(myPendataanTahun, ""))
                 Cmd.Parameters.AddWithValue("@semester", If(myPendataanSemester, ""))
-                Cmd.Parameters.AddWithValue("@thekey", ssnipkepsek)
+                Cmd.Parameters.AddWithValue("@thekey", nilai)
                 ' Each row commits on its own. If a row fails, earlier rows stay saved, and the
                 ' Catch skips all later rows.
                 Cmd.ExecuteNonQuery()
@@ -165,9 +156,7 @@ Partial Public Class FrmDataLPQ
 
         Try
 
-            Dim TipeSimpan As String
             DbConn = New OleDbConnection(MyconnStr)
-            TipeSimpan = "0"
 
             ' Uses the same four values that SimpanDetail stamps, so only the current province,
             ' district, year and semester are loaded.
@@ -261,15 +250,14 @@ Partial Public Class FrmDataLPQ
         Dim DbConn As OleDbConnection = Nothing
 
         Try
-            Dim pesancetak As DialogResult
+            Dim jawab As DialogResult
 
             ' OK removes every record for the current province, district, year and semester, not
             ' only the selected row.
-            pesancetak = MsgBox("Anda yakin akan hapus data semester " & myPendataanSemester & "   tahun='" & myPendataanTahun & "  ", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton1, "Hapus Data LPQ")
-            Select Case pesancetak
+            jawab = MsgBox("Anda yakin akan hapus data semester " & myPendataanSemester & "   tahun='" & myPendataanTahun & "  ", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton1, "Hapus Data LPQ")
+            Select Case jawab
                 Case Windows.Forms.DialogResult.OK
 
-                    DbConn = New OleDbConnection(MyconnStr)
                     MySQL = "delete from lpq_detail " _
                      & "where cprov=? and  cdist=? and  tahun=? and  semester=? "
 

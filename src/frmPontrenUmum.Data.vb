@@ -7,24 +7,22 @@ Partial Public Class frmPontrenUmum
     ''' statement.
     ''' </summary>
     Sub SimpanDetail()
-        Dim h As String = ""
-        Dim nilaiku, nilaiku2 As String
+        Dim sSQL As String = ""
+        Dim myNomorRecord, nilai As String
 
-        nilaiku = ""
-        nilaiku2 = ""
+        myNomorRecord = ""
+        nilai = ""
         ' One Random serves all rows, so each row draws the next number in a single sequence.
         Dim r As New Random
-        Dim rand_pass As Integer
+        Dim myRandom As Integer
 
-        Dim tmp1 As String = ""
-        Dim tmp2 As String = ""
-        Dim tmp3 As String = ""
+        Dim myKunciRandom1 As String = ""
+        Dim myKunciRandom2 As String = ""
+        Dim myTeksEnkrip As String = ""
 
         Dim i, j As Integer
         Dim Cn As OleDbConnection
-        Dim CmdBaru As OleDbCommand
         Cn = New OleDbConnection(MyconnStr)
-        CmdBaru = New OleDbCommand
 
         ' With zero rows the loop does not run, and the success message is still shown.
         For i = 0 To DataGridView1.Rows.Count - 1
@@ -65,73 +63,71 @@ Partial Public Class frmPontrenUmum
                                     "  create_date, create_by, cprov, cdist, tahun, semester, thekey " &
                                     "  ) values "
             ' This token is swapped for the record number once the statement is complete.
-            h = "('niprandom' "
+            sSQL = "('niprandom' "
             For j = 0 To DataGridView1.ColumnCount - 1
-                Dim now2 As DateTime
                 ' Only the first column starts the record number: the current time as text, with
                 ' "/", ":" and spaces removed. The format follows the current culture, so any
                 ' other separator stays in the number.
-                If j = "0" Then
-                    now2 = Now
-                    nilaiku = now2.ToString().Replace("/", "")
-                    nilaiku = nilaiku.ToString().Replace(":", "")
-                    nilaiku = nilaiku.ToString().Replace(" ", "")
+                If j = 0 Then
+                    myNomorRecord = Now.ToString().Replace("/", "")
+                    myNomorRecord = myNomorRecord.Replace(":", "")
+                    myNomorRecord = myNomorRecord.Replace(" ", "")
                 End If
                 ' Column 0 is read here before the Nothing check below, so every row must have a
                 ' value in its first cell.
-                If j = "0" Then
-                    nilaiku = nilaiku & DataGridView1.Item(j, i).Value.ToString().Replace("/", "")
+                If j = 0 Then
+                    myNomorRecord = myNomorRecord & DataGridView1.Item(j, i).Value.ToString().Replace("/", "")
                 End If
 
                 If DataGridView1.Item(j, i).Value Is Nothing Then
-                    nilaiku2 = ""
+                    nilai = ""
                 Else
-                    nilaiku2 = DataGridView1.Item(j, i).Value
+                    nilai = DataGridView1.Item(j, i).Value
                 End If
                 ' Each cell goes in as a quoted text literal, with apostrophes doubled so the text
                 ' stays inside its quotes.
-                nilaiku2 = nilaiku2.ToString().Replace("'", "''")
-                h = h & ", '" & nilaiku2 & "' "
+                nilai = nilai.Replace("'", "''")
+                sSQL = sSQL & ", '" & nilai & "' "
             Next
 
-            Dim t3 As String = hashClass.GetMd5Hash(Now)
+            Dim hashKey As String = hashClass.GetMd5Hash(Now)
 
-            Dim t4 As String = hashClass.GetMd5Hash(Now & Now)
+            Dim hashIV As String = hashClass.GetMd5Hash(Now & Now)
 
             Dim myDateTime As DateTime
             myDateTime = DateTime.Now
 
             ' Next excludes its upper bound, so this is always a 7-digit number from 1000000 to
             ' 9999998.
-            rand_pass = r.Next(1000000, 9999999)
+            myRandom = r.Next(1000000, 9999999)
             ' date() is left unquoted so the database evaluates it. The key token is filled only
             ' after encryption, so the encrypted text contains the token, not the key.
-            h = h & ",  date(), '" & Replace(myRealname, "'", "''") & "', '" & Replace(myCprov, "'", "''") & "', '" & Replace(myCdist, "'", "''") & "', '" & Replace(myPendataanTahun, "'", "''") & "', '" & Replace(myPendataanSemester, "'", "''") & "', 'kuncigembok' ); " 'tambahan
+            sSQL = sSQL & ",  date(), '" & Replace(myRealname, "'", "''") & "', '" & Replace(myCprov, "'", "''") & "', '" & Replace(myCdist, "'", "''") & "', '" & Replace(myPendataanTahun, "'", "''") & "', '" & Replace(myPendataanSemester, "'", "''") & "', 'kuncigembok' ); " 'tambahan
             ' MySQL is a field shared with the other methods, so every call overwrites it.
-            h = MySQL & h
+            sSQL = MySQL & sSQL
             ' The record number is the time digits, then column 0 without "/", then the 7-digit
             ' random. Replace changes every occurrence, including any that appear in cell text. It
             ' runs before encryption, so the key covers the record number.
-            h = h.Replace("niprandom", nilaiku & rand_pass)
+            sSQL = sSQL.Replace("niprandom", myNomorRecord & myRandom)
             'encrypt
-            tmp1 = myDateTime.Ticks.ToString.Substring(0, 5)
+            myKunciRandom1 = myDateTime.Ticks.ToString.Substring(0, 5)
             ' This is the first digit of the millisecond: 437 gives "4", 37 gives "3", 7 gives
             ' "7". Any value 0 to 999 has at least one digit, so the Substring never fails.
-            tmp2 = myDateTime.Millisecond.ToString.Substring(0, 1)
-            tmp3 = EncryptRJ256(t3, t4, h)
-            ' The key is laid out as ms digit, five tick digits, t3, cipher, t4, then the same
+            myKunciRandom2 = myDateTime.Millisecond.ToString.Substring(0, 1)
+            myTeksEnkrip = EncryptRJ256(hashKey, hashIV, sSQL)
+            ' The key is laid out as ms digit, five tick digits, hashKey, cipher, hashIV, then the same
             ' five digits and ms digit. With "4" and "63845", it starts "463845" and ends
             ' "638454".
-            nilaiku2 = tmp2 & tmp1 & t3 & tmp3 & t4 & tmp1 & tmp2
+            nilai = myKunciRandom2 & myKunciRandom1 & hashKey & myTeksEnkrip & hashIV & myKunciRandom1 & myKunciRandom2
             ' Replace also changes this token if it appears in cell text.
-            h = h.Replace("kuncigembok", nilaiku2)
+            sSQL = sSQL.Replace("kuncigembok", nilai)
 
             ' Each row opens and closes its own connection. If an insert throws, earlier rows stay
             ' saved, later rows are skipped, and no message appears.
             Cn = New OleDbConnection(MyconnStr)
             Cn.Open()
             ' Cmd is a field shared with the load and delete methods.
-            Cmd = New OleDbCommand(h, Cn)
+            Cmd = New OleDbCommand(sSQL, Cn)
 
             Cmd.ExecuteNonQuery()
             Cn.Close()
@@ -166,8 +162,6 @@ Partial Public Class frmPontrenUmum
         Dim MyCon As OleDbConnection = Nothing
         Try
             'membuat koneksi baru
-
-            Dim Masukan As String = "0"
             MyCon = New OleDbConnection(MyconnStr)
             ' Nothing here clears the grid, so loading twice lists each row twice.
             MySQL = "select * from pontren_umum_detail where cprov='" & Replace(myCprov, "'", "''") _
@@ -412,7 +406,6 @@ Partial Public Class frmPontrenUmum
                         & "' and  tahun='" & Replace(myPendataanTahun, "'", "''") _
                         & "' and  semester='" & Replace(myPendataanSemester, "'", "''") _
                         & "' "
-                    MyCon = New OleDbConnection(MyconnStr)
                     MyCon.Open()
                     Cmd = New OleDbCommand(MySQL, MyCon)
                     Cmd.ExecuteNonQuery()
