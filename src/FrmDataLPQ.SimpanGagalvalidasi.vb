@@ -114,148 +114,148 @@ Partial Public Class FrmDataLPQ
                         ' Z, 26 to AA and 47 to AV. A grid column past index 47 still gets its
                         ' value written but is never coloured. ColorIndex 3 is red in Excel's
                         ' default palette.
-                        If kolom = "0" Then
+                        If kolom = 0 Then
                             excelWs.Range("A" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "1" Then
+                        If kolom = 1 Then
                             excelWs.Range("B" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "2" Then
+                        If kolom = 2 Then
                             excelWs.Range("C" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "3" Then
+                        If kolom = 3 Then
                             excelWs.Range("D" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "4" Then
+                        If kolom = 4 Then
                             excelWs.Range("E" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "5" Then
+                        If kolom = 5 Then
                             excelWs.Range("F" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "6" Then
+                        If kolom = 6 Then
                             excelWs.Range("G" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "7" Then
+                        If kolom = 7 Then
                             excelWs.Range("H" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "8" Then
+                        If kolom = 8 Then
                             excelWs.Range("I" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "9" Then
+                        If kolom = 9 Then
                             excelWs.Range("J" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "10" Then
+                        If kolom = 10 Then
                             excelWs.Range("K" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "11" Then
+                        If kolom = 11 Then
                             excelWs.Range("L" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "12" Then
+                        If kolom = 12 Then
                             excelWs.Range("M" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "13" Then
+                        If kolom = 13 Then
                             excelWs.Range("N" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "14" Then
+                        If kolom = 14 Then
                             excelWs.Range("O" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "15" Then
+                        If kolom = 15 Then
                             excelWs.Range("P" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "16" Then
+                        If kolom = 16 Then
                             excelWs.Range("Q" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "17" Then
+                        If kolom = 17 Then
                             excelWs.Range("R" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "18" Then
+                        If kolom = 18 Then
                             excelWs.Range("S" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "19" Then
+                        If kolom = 19 Then
                             excelWs.Range("T" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "20" Then
+                        If kolom = 20 Then
                             excelWs.Range("U" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "21" Then
+                        If kolom = 21 Then
                             excelWs.Range("V" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "22" Then
+                        If kolom = 22 Then
                             excelWs.Range("W" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "23" Then
+                        If kolom = 23 Then
                             excelWs.Range("X" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "24" Then
+                        If kolom = 24 Then
                             excelWs.Range("Y" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "25" Then
+                        If kolom = 25 Then
                             excelWs.Range("Z" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "26" Then
+                        If kolom = 26 Then
                             excelWs.Range("AA" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "27" Then
+                        If kolom = 27 Then
                             excelWs.Range("AB" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "28" Then
+                        If kolom = 28 Then
                             excelWs.Range("AC" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "29" Then
+                        If kolom = 29 Then
                             excelWs.Range("AD" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "30" Then
+                        If kolom = 30 Then
                             excelWs.Range("AE" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "31" Then
+                        If kolom = 31 Then
                             excelWs.Range("AF" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "32" Then
+                        If kolom = 32 Then
                             excelWs.Range("AG" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "33" Then
+                        If kolom = 33 Then
                             excelWs.Range("AH" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "34" Then
+                        If kolom = 34 Then
                             excelWs.Range("AI" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "35" Then
+                        If kolom = 35 Then
                             excelWs.Range("AJ" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "36" Then
+                        If kolom = 36 Then
                             excelWs.Range("AK" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "37" Then
+                        If kolom = 37 Then
                             excelWs.Range("AL" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "38" Then
+                        If kolom = 38 Then
                             excelWs.Range("AM" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "39" Then
+                        If kolom = 39 Then
                             excelWs.Range("AN" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "40" Then
+                        If kolom = 40 Then
                             excelWs.Range("AO" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "41" Then
+                        If kolom = 41 Then
                             excelWs.Range("AP" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "42" Then
+                        If kolom = 42 Then
                             excelWs.Range("AQ" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "43" Then
+                        If kolom = 43 Then
                             excelWs.Range("AR" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "44" Then
+                        If kolom = 44 Then
                             excelWs.Range("AS" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "45" Then
+                        If kolom = 45 Then
                             excelWs.Range("AT" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "46" Then
+                        If kolom = 46 Then
                             excelWs.Range("AU" & baris + 6).Interior.ColorIndex = 3
                         End If
-                        If kolom = "47" Then
+                        If kolom = 47 Then
                             excelWs.Range("AV" & baris + 6).Interior.ColorIndex = 3
                         End If
                     End If
