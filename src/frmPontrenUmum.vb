@@ -11,8 +11,8 @@ Partial Public Class frmPontrenUmum
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim i As Integer
 
-        Dim mulaiBaris, jmlBaris As Integer
-        Dim jmlFoto As Integer
+        Dim mulaiBaris As Integer
+        Dim barisTerakhir As Integer
         Dim jmlKolom As Integer
         Dim Point As Integer
         Dim NilaiNya As Object
@@ -52,12 +52,11 @@ Partial Public Class frmPontrenUmum
             xlSheet = xlBook.Worksheets(namaSheet)
             xlRange = xlSheet.UsedRange
 
-            jmlFoto = xlRange.Rows.Count
-            jmlBaris = xlRange.Rows.Count - 4
+            barisTerakhir = xlRange.Rows.Count
             ProgressBar1.Maximum = 100
             ProgressBar1.Value = 0
             jmlKolom = xlRange.Columns.Count
-            For mulaiBaris = 8 To jmlFoto
+            For mulaiBaris = 8 To barisTerakhir
                 SetNilaiku()
                 For i = 1 To jmlKolom
 
@@ -81,7 +80,7 @@ Partial Public Class frmPontrenUmum
                             Var2 = NilaiNya.value
                             StatVar2 = "1"
                             Var2 = Var2.Replace("'", "''")
-                            Var2 = StrConv(Var2, 3)
+                            Var2 = StrConv(Var2, VbStrConv.ProperCase)
                         End If
                     End If
 
@@ -100,7 +99,7 @@ Partial Public Class frmPontrenUmum
                             StatVar4 = "1"
                         End If
                         If Var4 <> Nothing Then Var4 = Var4.ToString.Replace("'", "''")
-                        If Var4 <> Nothing Then Var4 = StrConv(Var4, 3)
+                        If Var4 <> Nothing Then Var4 = StrConv(Var4, VbStrConv.ProperCase)
                     End If
 
                     If i = 5 Then
@@ -122,7 +121,7 @@ Partial Public Class frmPontrenUmum
                             Var6 = NilaiNya.value
                             StatVar6 = CekStatus("select cprov from mst_provinsi where propinsi='" & Replace(Var6, "'", "''") & "'    group by cprov ", "cprov")
                             If Var6 <> Nothing Then Var6 = Var6.ToString.Replace("'", "''")
-                            If Var6 <> Nothing Then Var6 = StrConv(Var6, 3)
+                            If Var6 <> Nothing Then Var6 = StrConv(Var6, VbStrConv.ProperCase)
                         End If
                     End If
 
@@ -132,7 +131,7 @@ Partial Public Class frmPontrenUmum
                             StatVar7 = CekStatus("select cdist from mst_provinsi where propinsi='" & Var6 & "'  and  kabupaten='" & Replace(Var7, "'", "''") & "'  group by cprov, cdist ", "cdist")
                         End If
                         If Var7 <> Nothing Then Var7 = Var7.ToString.Replace("'", "''")
-                        If Var7 <> Nothing Then Var7 = StrConv(Var7, 3)
+                        If Var7 <> Nothing Then Var7 = StrConv(Var7, VbStrConv.ProperCase)
 
                     End If
 
@@ -142,7 +141,7 @@ Partial Public Class frmPontrenUmum
                             StatVar8 = CekStatus("select ckec from mst_provinsi where propinsi='" & Var6 & "'  and  kabupaten='" & Var7 & "' and  kecamatan='" & Replace(Var8, "'", "''") & "' group by cprov, cdist, ckec", "ckec")
                         End If
                         If Var8 <> Nothing Then Var8 = Var8.ToString.Replace("'", "''")
-                        If Var8 <> Nothing Then Var8 = StrConv(Var8, 3)
+                        If Var8 <> Nothing Then Var8 = StrConv(Var8, VbStrConv.ProperCase)
                     End If
 
                     If i = 9 Then
@@ -151,7 +150,7 @@ Partial Public Class frmPontrenUmum
                             StatVar9 = "1"
                         End If
                         If Var9 <> Nothing Then Var9 = Var9.ToString.Replace("'", "''")
-                        If Var9 <> Nothing Then Var9 = StrConv(Var9, 3)
+                        If Var9 <> Nothing Then Var9 = StrConv(Var9, VbStrConv.ProperCase)
                     End If
 
                     If i = 10 Then
@@ -1185,7 +1184,7 @@ Partial Public Class frmPontrenUmum
                             Var88 = NilaiNya.value
                             If (Var88 <> Nothing Or Var88 <> "") And Var86 = 1 Then
                                 Var88 = Var88.Replace("'", "''")
-                                Var88 = StrConv(Var88, 3)
+                                Var88 = StrConv(Var88, VbStrConv.ProperCase)
                                 StatVar88 = "1"
                             End If
                             If (Var88 = Nothing Or Var88 = "") And Var86 = 1 Then
@@ -1205,7 +1204,7 @@ Partial Public Class frmPontrenUmum
                             Var89 = NilaiNya.value
                             If (Var89 <> Nothing Or Var89 <> "") And Var86 = 1 Then
                                 Var89 = Var89.Replace("'", "''")
-                                Var89 = StrConv(Var89, 3)
+                                Var89 = StrConv(Var89, VbStrConv.ProperCase)
                                 StatVar89 = "1"
                             End If
                             If (Var89 = Nothing Or Var89 = "") And Var86 = 1 Then
@@ -2018,7 +2017,7 @@ Partial Public Class frmPontrenUmum
                 End If
                 If ProgressBar1.Value = 90 Then
                     ProgressBar1.Value = 90
-                Else : ProgressBar1.Value = (mulaiBaris - 7) * 100 \ (jmlFoto - 7)
+                Else : ProgressBar1.Value = (mulaiBaris - 7) * 100 \ (barisTerakhir - 7)
                 End If
                 Label3.Text = ProgressBar1.Value & " %"
             Next
