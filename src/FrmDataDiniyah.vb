@@ -6,21 +6,10 @@ Partial Public Class FrmDataDiniyah
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' WithEvents lets Handles clauses attach event handlers to these controls. Renaming or
-    ''' removing one of these fields breaks every Handles clause that names it. Assigning a
-    ''' different control to the field unhooks the handlers from the old control and hooks them to
-    ''' the new one.
-    ''' </summary>
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' Like every control here, ProgressBar1 must be updated on the thread that created the form. A
-    ''' change made from another thread can throw InvalidOperationException, and the bar only
-    ''' repaints when that thread gets to process messages.
-    ''' </summary>
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
@@ -39,11 +28,6 @@ Partial Public Class FrmDataDiniyah
     Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
-    ''' <summary>
-    ''' Keeping each column as a field lets code reach it without an index or a name string. If a
-    ''' user or code reorders the columns, only DisplayIndex changes, so the field still points to
-    ''' the same column.
-    ''' </summary>
     Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents nip As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column15 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -111,40 +95,14 @@ Partial Public Class FrmDataDiniyah
     Friend WithEvents DataGridViewTextBoxColumn66 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn67 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    ''' <summary>
-    ''' Class-level Dim fields are Private to each instance of this form and keep their values
-    ''' between method calls. A value written while handling one record stays until something
-    ''' overwrites it, so a later record can read a leftover value if a field is not reset.
-    ''' </summary>
     Dim row() As String
     Dim myStringElements As String
-    ''' <summary>
-    ''' Declared as System.Array, this field accepts an array of any element type. A wrong element
-    ''' type therefore shows up only at run time, not at compile time.
-    ''' </summary>
     Dim myStringNilai As Array
     Dim mystrSQL As String
-    ''' <summary>
-    ''' Integer fields start at 0, so one read before any assignment gives 0 instead of failing.
-    ''' </summary>
     Dim myNilai As Integer
     Dim myNilai1 As Integer
-    ''' <summary>
-    ''' Starts as False and stays False until a method sets it. Because it is a field, the value
-    ''' from the previous check remains until it is assigned again.
-    ''' </summary>
     Dim dateCheck As Boolean
-    ''' <summary>
-    ''' In VB.NET one As clause types every name listed before it, so Tanggal1 and Tanggal2 are both
-    ''' DateTime. An unset DateTime holds DateTime.MinValue rather than Nothing, so a check for "not
-    ''' yet set" has to compare against that value.
-    ''' </summary>
     Dim Tanggal1, Tanggal2 As DateTime
-    ''' <summary>
-    ''' The same rule applies to these lines: every Var and StatVar name is a String and starts as
-    ''' Nothing. String.IsNullOrEmpty treats Nothing as empty, but calling a member such as Length
-    ''' or Trim on an unassigned one throws NullReferenceException.
-    ''' </summary>
     Dim Var1, Var2, Var3, Var4, Var5, Var6, Var7, Var8, Var9, Var10 As String
     Dim Var11, Var12, Var13, Var14, Var15, Var16, Var17, Var18, Var19, Var20 As String
     Dim Var21, Var22, Var23, Var24, Var25, Var26, Var27, Var28, Var29, Var30 As String
@@ -161,10 +119,6 @@ Partial Public Class FrmDataDiniyah
     Dim StatVar51, StatVar52, StatVar53, StatVar54, StatVar55, StatVar56, StatVar57, StatVar58, StatVar59, StatVar60 As String
     Dim StatVar61, StatVar62, StatVar63, StatVar64, StatVar65, StatVar66, StatVar67, StatVar68, StatVar69, StatVar70 As String
     Dim StatVar71, StatVar72, StatVar73, StatVar74, StatVar75, StatVar76, StatVar77, StatVar78, StatVar79, StatVar80 As String
-    ''' <summary>
-    ''' All of these Integer fields start at 0 and, like the fields above, keep their values from
-    ''' one call to the next.
-    ''' </summary>
     Dim Var20Xyy As Integer
     Dim Var20X As Integer
     Dim Var21X As Integer
@@ -175,11 +129,6 @@ Partial Public Class FrmDataDiniyah
     Dim Var26X As Integer
     Dim Var27X As Integer
 
-    ''' <summary>
-    ''' VB identifiers are not case-sensitive. Var31Xx and Var31x differ only by the extra letter,
-    ''' and a new field spelled Var31XX or Var32XX would clash with an existing one even though the
-    ''' case differs.
-    ''' </summary>
     Dim Var31Xxyy As Integer
     Dim Var31Xx As Integer
     Dim Var32xX As Integer

@@ -5,10 +5,6 @@ Imports myLogin
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmDataLPQ
 
-    ''' <summary>
-    ''' Every WithEvents control and column field stays Nothing until InitializeComponent assigns
-    ''' it, so no code that touches a control may run before this call.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -16,12 +12,8 @@ Partial Public Class FrmDataLPQ
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' The Try/Finally ensures the base form still releases its handle and child controls even
-        ' if disposing the component container throws.
         Try
-            ' AndAlso skips components.Dispose when disposing is False, as on the finalizer path,
-            ' and when no component was ever added to the container.
-            If disposing AndAlso components Is Nothing = False Then
+            If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
@@ -32,11 +24,6 @@ Partial Public Class FrmDataLPQ
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' The class carries the DesignerGenerated attribute, so the designer rewrites these
-    ''' declarations and changes belong in the designer. Assigning a WithEvents field rewires every
-    ''' Handles clause bound to it, and renaming one breaks those handlers at compile time.
-    ''' </summary>
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Button4 As System.Windows.Forms.Button
@@ -58,10 +45,6 @@ Partial Public Class FrmDataLPQ
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' Column fields keep their designer names, so code that reaches a column through one of these
-    ''' fields stops compiling if the field is renamed.
-    ''' </summary>
     Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column15 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents nip As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -161,47 +144,17 @@ Partial Public Class FrmDataLPQ
     Friend WithEvents DataGridViewTextBoxColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
 
 #Region "DECLARATION"
-    ''' <summary>
-    ''' Dim at class level makes every field in this region private to the form and form-level. A
-    ''' value set during one import or check pass survives into the next unless the code reassigns
-    ''' it.
-    ''' </summary>
     Dim row As String()
-    ''' <summary>
-    ''' myStringElements and mystrSQL start as an empty string, while the Var and StatVar strings
-    ''' start as Nothing, so code that concatenates or compares them must allow for either.
-    ''' </summary>
     Dim myStringElements As String = ""
-    ''' <summary>
-    ''' Declared as the untyped Array, so it can take an array of any element type or rank. It holds
-    ''' Nothing until assigned.
-    ''' </summary>
     Dim myStringNilai As Array
     Dim mystrSQL As String = ""
-    ''' <summary>
-    ''' myNilai and myNilai1 start at 0 and keep their last value between passes, so a counter
-    ''' reused without resetting carries over the previous total.
-    ''' </summary>
     Dim myNilai As Integer = 0
     Dim myNilai1 As Integer = 0
-    ''' <summary>
-    ''' Starts False, and as a form-level flag it keeps the result of the last check until it is
-    ''' reassigned.
-    ''' </summary>
     Dim dateCheck As Boolean
 
-    ''' <summary>
-    ''' Both dates start at the Date default, the minimum Date value, rather than an empty value, so
-    ''' a test for "not set" has to compare against that default.
-    ''' </summary>
     Dim Tanggal1 As Date
     Dim Tanggal2 As Date
 
-    ''' <summary>
-    ''' Var1 to Var80 have no initial value, so each is Nothing until first set. Under the =
-    ''' operator a Nothing string equals "", but calling a String method on it throws a
-    ''' NullReferenceException.
-    ''' </summary>
     Dim Var1 As String
     Dim Var2 As String
     Dim Var3 As String
@@ -286,10 +239,6 @@ Partial Public Class FrmDataLPQ
     Dim Var79 As String
     Dim Var80 As String
 
-    ''' <summary>
-    ''' Integer companions exist only for suffixes 21 to 32, in two sets, x and xx. Both start at 0,
-    ''' which cannot be told apart from a value that was really set to 0.
-    ''' </summary>
     Dim Var21x As Integer
     Dim Var22x As Integer
     Dim Var23x As Integer
@@ -316,10 +265,6 @@ Partial Public Class FrmDataLPQ
     Dim Var31xx As Integer
     Dim Var32xx As Integer
 
-    ''' <summary>
-    ''' StatVar1 to StatVar80 follow the same numbering as Var1 to Var80, and like them each starts
-    ''' as Nothing.
-    ''' </summary>
     Dim StatVar1 As String
     Dim StatVar2 As String
     Dim StatVar3 As String
@@ -404,11 +349,6 @@ Partial Public Class FrmDataLPQ
     Dim StatVar79 As String
     Dim StatVar80 As String
 
-    ''' <summary>
-    ''' Field initializers run before the constructor body, so this single instance exists before
-    ''' InitializeComponent runs. It is then shared by every method of the form for the form's whole
-    ''' lifetime.
-    ''' </summary>
     Dim hashClass As New MD5Class
 #End Region
 
