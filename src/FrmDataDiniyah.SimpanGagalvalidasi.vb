@@ -17,8 +17,6 @@ Partial Public Class FrmDataDiniyah
         Dim excelApp As Excel.Application = Nothing
         Dim excelWb As Excel.Workbook = Nothing
         Try
-            ' Missing.Value fills the optional template argument, so Workbooks.Add creates a
-            ' default blank workbook.
             Dim MissingValue As Object = System.Reflection.Missing.Value
             ' The file name is built from myID and today's date as ddMMyyyy, so 5 March 2016 gives
             ' 05032016. Two exports with the same id on the same day get the same path. The
@@ -277,8 +275,6 @@ Partial Public Class FrmDataDiniyah
 
             ' The sheet is renamed before saving so the saved file carries the new name.
             excelWs.Name = "Diniyah"
-            ' SaveAs on the worksheet writes the whole workbook, including the sheet name set just
-            ' above.
             excelWs.SaveAs(file_baru)
             ' Close the workbook, quit Excel, and only then hand the references to releaseObject.
             ' This lets the Excel instance started above end once the file is written.

@@ -22,14 +22,8 @@ Partial Public Class FrmDataLPQ
     ' The progress bar is reset before browsing so a finished earlier import doesn't show as
     ' progress for the new file.
     ProgressBar1.Value = 0
-    ' The filter is pairs of label|pattern separated by "|". Each pair is one entry in the
-    ' dialog's file-type list.
     dilFile.Filter = "  Excel > 2007 Files (*.xlsx)|*.xlsx|  Excel < 2007 Files (*.xls)|*.xls"
-    ' FilterIndex is 1-based, so 2 preselects the .xls filter; .xlsx workbooks stay hidden until
-    ' the user switches the filter.
     dilFile.FilterIndex = 2
-    ' This puts the process's current directory back after the dialog closes, so relative paths
-    ' used elsewhere still resolve as before.
     dilFile.RestoreDirectory = True
     ' The import button is disabled before the dialog opens, so cancelling leaves it disabled even
     ' if a file was chosen earlier. It is re-enabled only after a new selection is confirmed.

@@ -124,7 +124,6 @@ Partial Public Class FrmDataLPQ
                 For ip As Integer = 0 To nilaiKolom.Count - 1
                     Cmd.Parameters.AddWithValue("@p" & ip, nilaiKolom(ip))
                 Next
-                ' Concatenating with "" turns Nothing into an empty string.
                 Cmd.Parameters.AddWithValue("@create_by", "" & myRealname)
                 Cmd.Parameters.AddWithValue("@cprov", If(myCprov, ""))
                 Cmd.Parameters.AddWithValue("@cdist", If(myCdist, ""))

@@ -22,8 +22,6 @@ Partial Public Class FrmDataLPQ
             ' The name combines myID with the day in ddMMyyyy form. A second export with the same
             ' myID on the same day therefore targets the same path.
             file_baru = Application.StartupPath & "\validasi-Error\" & "Validasi LPQ (error) " & myID & " -- " & Now.ToString("ddMMyyyy") & ".xls"
-            ' Missing.Value tells the COM call that the optional argument is omitted, so
-            ' Workbooks.Add uses its default.
             missing = Reflection.Missing.Value
             Dim excelWs As Excel.Worksheet
             'Instantiate 'dynamic' variables of the Excel class
@@ -105,9 +103,6 @@ Partial Public Class FrmDataLPQ
                         value = "'" & DataGridView2.Item(kolom, baris).Value
                     End If
                     excelWs.Cells(baris + 6, kolom + 1).value = value
-                    ' Color equality in .NET also compares the known-color name, so only cells
-                    ' styled with Color.Red itself are marked here; a red made with
-                    ' Color.FromArgb(255, 0, 0) does not match.
                     If DataGridView2.Item(kolom, baris).Style.BackColor = Color.Red Then
                         ' Each branch maps a grid column index to its sheet column letter, the
                         ' same column that Cells(baris + 6, kolom + 1) wrote: 0 goes to A, 25 to
