@@ -12,9 +12,7 @@ Partial Public Class FrmDataDiniyah
 
     ''' <summary>
     ''' Returns every slot and flag to its starting state so nothing from the previous record
-    ''' carries over to the next one. It only assigns private fields, so calling it twice in a row
-    ''' gives the same result as calling it once, and the two blocks can run in either order.
-    ''' Because it is Public, code outside this form can also trigger the reset.
+    ''' carries over to the next one.
     ''' </summary>
     Public Sub SetNilaiku()
         ' Each slot gets an empty string here rather than Nothing. A slot added to the

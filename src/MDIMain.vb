@@ -46,9 +46,9 @@ Public Class MDIMain
     ''' Asks with OK/Cancel; only OK exits, and Cancel leaves every form open.
     ''' </summary>
     Private Sub TutUp()
-        Dim A As DialogResult
-        A = MsgBox("Anda yakin akan keluar dari sistem aplikasi ?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Keluar Aplikasi")
-        Select Case A
+        Dim jawab As DialogResult
+        jawab = MsgBox("Anda yakin akan keluar dari sistem aplikasi ?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Keluar Aplikasi")
+        Select Case jawab
             Case DialogResult.OK
                 Dispose()
                 Me.Close()
